@@ -198,7 +198,7 @@ namespace Traitimage.Bitmaps.Traitements
                     bitmapPtr[indicePixelBitmap + 2] = bitmapPtr[indicePixelBitmapMirroire + 2];
 
                     indicePixelBitmap = (x + n) * 3 + (heightCopie - y) * heightStride;
-                    indicePixelBitmapMirroire = (x + n) * 3 + (heightCopie - (2 * n - y + 1)) * heightStride;
+                    indicePixelBitmapMirroire = (x + n) * 3 + (heightCopie - (2 * n - y + 2)) * heightStride;
                     bitmapPtr[indicePixelBitmap] = bitmapPtr[indicePixelBitmapMirroire];
                     bitmapPtr[indicePixelBitmap + 1] = bitmapPtr[indicePixelBitmapMirroire + 1];
                     bitmapPtr[indicePixelBitmap + 2] = bitmapPtr[indicePixelBitmapMirroire + 2];

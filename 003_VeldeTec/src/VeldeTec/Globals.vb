@@ -16,6 +16,7 @@ Public Class Globals
         VSDotNetIDE_XPOliveGreen = 6
         VSDotNetIDE_XPClassic = 7
         Custom = 8
+        Image = Custom
     End Enum
 
     Public Enum IconStyle
@@ -29,6 +30,7 @@ Public Class Globals
         IconSunken = 7
         IconSunkenInner = 8
         IconSunkenOuter = 9
+        SelectColorImage = IconNone
     End Enum
 
     ''' <summary>
@@ -38,6 +40,7 @@ Public Class Globals
     Public Enum MenuBarItemFillStyles
         FillColor = 0
         FillGradient = 1
+        UseBarColor = FillColor
     End Enum
 
     Public Enum BackColorStyles
@@ -45,6 +48,7 @@ Public Class Globals
         DefaultColor = 1
         CustomColor = 2
         GradientColor = 3
+        SolidColor = CustomColor
     End Enum
 
     Public Enum CheckedMenuItemStyle

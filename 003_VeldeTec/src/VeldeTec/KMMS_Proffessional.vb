@@ -48,7 +48,7 @@ Namespace VeldeTec
      ProvideProperty("IconStyle", GetType(MiriMexSkinner)), _
      ProvideProperty("SelectMenuStyle", GetType(MiriMexSkinner)), _
      ProvideProperty("SelectMenuBarItemFillStyle", GetType(MiriMexSkinner))> _
-    Public Class KMMS_Proffessional
+    Public Class MiriMexSkinner
         Inherits Component
         Implements IExtenderProvider
 
