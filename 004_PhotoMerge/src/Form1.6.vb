@@ -609,7 +609,7 @@ GetFoto:
     Private Sub picDest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDest.Click
         Dim large As New LargePreview
         With large
-            .PictureBitmap = CType(picDest.Image, Bitmap)
+            .PictureBitmap = If(picDest.Image Is Nothing, Nothing, New Bitmap(picDest.Image))
             .ShowDialog(Me)
         End With
 

@@ -548,7 +548,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        Dim formular = New Form3
+        Dim formular = New EditEXIFNames
         formular.Show()
     End Sub
 

@@ -144,4 +144,93 @@ Partial Public Class Form1
     Friend WithEvents CheckBox25 As System.Windows.Forms.CheckBox
     Friend WithEvents GlassButton16 As Glass.GlassButton
 
+    ''' <summary>
+    ''' Applies My.Settings.Language ("" keeps the culture chosen in New). True when the UI culture
+    ''' changed, so that the caller rebuilds the form.
+    ''' </summary>
+    Private Function SetLanguage() As Boolean
+        Dim jazyk As String = My.Settings.Language
+        If jazyk = "" OrElse jazyk = Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName Then Return False
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo(jazyk)
+        Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture(jazyk)
+        Return True
+    End Function
+
+    Private Sub CheckActiveLang()
+        For Each polozka As ToolStripMenuItem In New ToolStripMenuItem() {ENEnglishToolStripMenuItem, CZČeskyToolStripMenuItem, ESToolStripMenuItem}
+            polozka.Checked = (CStr(polozka.Tag) = Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Any HTTP answer from the map host (an error status too) counts as available.
+    ''' </summary>
+    Private Sub NetworkServicesCheck()
+        Try
+            Dim dotaz As Net.HttpWebRequest = CType(Net.WebRequest.Create(New Uri(My.Settings.Maps_url).GetLeftPart(UriPartial.Authority)), Net.HttpWebRequest)
+            dotaz.Timeout = 2000
+            dotaz.GetResponse().Close()
+            InternetIsAvailable = True
+        Catch ex As Net.WebException When ex.Response IsNot Nothing
+            ex.Response.Close()
+            InternetIsAvailable = True
+        Catch ex As Exception
+            InternetIsAvailable = False
+        End Try
+        Try
+            GeonamesIsAvailable = BenjaminSchroeter.GeoNames.GeoNamesOrgWebservice.FindNearby(50.08D, 14.42D, CType(3, BenjaminSchroeter.GeoNames.GeoNamesDataStyle)) IsNot Nothing
+        Catch ex As Exception
+            GeonamesIsAvailable = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Static map around the photo's GPS position; the size grows with VelikostCtrl1 (3 gives
+    ''' 640x480). Nothing for photos without GPS or when the map cannot be had.
+    ''' </summary>
+    Private Function GetGoogleMap(ByVal dbfr As dbfoto.fotodataRow) As Image
+        If dbfr.GPS_lat = 0 And dbfr.GPS_long = 0 Then Return Nothing
+        Dim typy() As String = {"roadmap", "satellite", "terrain", "hybrid"}
+        Dim ic As CultureInfo = CultureInfo.InvariantCulture
+        Try
+            Dim url As String = String.Format(ic, "{0}?center={1},{2}&zoom={3}&size={4}x{5}&maptype={6}", _
+                                              My.Settings.Maps_url, dbfr.GPS_lat, dbfr.GPS_long, VelikostCtrl2.Value, _
+                                              160 * (VelikostCtrl1.Value + 1), 120 * (VelikostCtrl1.Value + 1), typy(ComboBox4.SelectedIndex))
+            Using klient As New Net.WebClient
+                Return Image.FromStream(New IO.MemoryStream(klient.DownloadData(url)))
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' White margin that pads the page to the print ratio Pomer (long side / short side),
+    ''' lengthened by NumericUpDown5 % when CheckBox4 is on. The margin lies along the photo's long
+    ''' side: Width for landscape, Height for portrait (as TotalSize adds it). The other dimension
+    ''' is the text area beside the photo for PlochaProText: the photo's side, or for Orientace 1
+    ''' (placed outside the frame) the whole page side.
+    ''' </summary>
+    Private Function BilyOkraj(ByVal img As Image, ByVal ram As Size, ByVal vyskaProuzku As Single) As m_bo
+        Dim bo As m_bo
+        If CheckBox12.Checked = False Then Return bo
+        Dim cil As Single = Pomer
+        If CheckBox4.Checked Then cil = cil * CSng(1 + NumericUpDown5.Value / 100)
+        If RadioButton6.Checked Then
+            bo.Orientace = 2
+        ElseIf RadioButton7.Checked Then
+            bo.Orientace = 1
+        End If
+        If img.Width > img.Height Then
+            bo.Velikost.Width = Math.Max(0, CInt(cil * (img.Height + vyskaProuzku + 2 * ram.Height) - img.Width - 2 * ram.Width))
+            bo.Velikost.Height = img.Height
+            If bo.Orientace = 1 Then bo.Velikost.Height += CInt(vyskaProuzku + 2 * ram.Height)
+        Else
+            bo.Velikost.Height = Math.Max(0, CInt(cil * (img.Width + 2 * ram.Width) - img.Height - vyskaProuzku - 2 * ram.Height))
+            bo.Velikost.Width = img.Width
+            If bo.Orientace = 1 Then bo.Velikost.Width += 2 * ram.Width
+        End If
+        Return bo
+    End Function
+
 End Class

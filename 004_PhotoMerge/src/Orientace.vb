@@ -520,7 +520,7 @@ Public Class Orientace
         Splitter2.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub DisplayEXIF()
+    Private Sub DisplayEXIF() Handles ListView1.SelectedIndexChanged
         ' Runs only for exactly one selected item. It replaces EXIFdata, which EXIFExport writes
         ' out.
         If ListView1.SelectedItems.Count <> 1 Then Exit Sub
