@@ -110,7 +110,7 @@ Public Class ExifReader
     Public Shared Function GetEXIFnames(ByVal lang As String) As Hashtable
         Dim nazvy As New Hashtable
         If lang = "" Then lang = CultureInfo.CurrentUICulture.TwoLetterISOLanguageName
-        Dim ct As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim ct As String = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
         Dim soubor As String = Path.Combine(ct, "EXIFnames_" & lang & ".csv")
         If Not File.Exists(soubor) Then soubor = Path.Combine(ct, "EXIFnames_en.csv")
         If Not File.Exists(soubor) Then Return nazvy

@@ -346,6 +346,7 @@ Partial Public Class Form1
             End If
         Next
         pomer_stran_updown.Value = My.Settings.Options_pomer_stran_cust
+        Pomer = GetPomerStran()
     End Sub
 
     ''' <summary>

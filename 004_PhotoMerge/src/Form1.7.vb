@@ -556,4 +556,19 @@ Partial Public Class Form1
         GroupBox3.Enabled = display_map_chb.Checked
     End Sub
 
+    Private Sub CheckBox27_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged, RadioButton17.CheckedChanged, RadioButton18.CheckedChanged
+        CheckBox27.Enabled = RadioButton18.Checked
+        VelikostCtrl1.Enabled = Not (RadioButton18.Checked And CheckBox27.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' The controls' values are saved first, because Form1_Load rebuilds the form in the new language
+    ''' and reads them back.
+    ''' </summary>
+    Private Sub ENEnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ENEnglishToolStripMenuItem.Click, CZČeskyToolStripMenuItem.Click, ESToolStripMenuItem.Click
+        CfgWrite()
+        My.Settings.Language = CStr(CType(sender, ToolStripItem).Tag)
+        Form1_Load(Me, e)
+    End Sub
+
 End Class

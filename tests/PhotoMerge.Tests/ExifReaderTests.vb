@@ -5,7 +5,7 @@ Imports ER = ExifReader.ExifReader
 Public Class ExifReaderTests
 
     Private Shared Function Soubor(ByVal nazev As String) As String
-        Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", nazev)
+        Return Path.Combine(Path.GetDirectoryName(GetType(ExifReaderTests).Assembly.Location), "data", nazev)
     End Function
 
     <Theory>

@@ -43,7 +43,7 @@ Public Class PM_FunkceTests
 
     <Fact>
     Public Sub MetadataLite_ReadsGpsAndCommentThroughTheImagingStandIn()
-        Dim md As New Metadata_lite(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "exif_mm.jpg"))
+        Dim md As New Metadata_lite(Data("exif_mm.jpg"))
         md.ReadAllMetadata()
         Assert.True(Metadata_lite.ContainsGPS(md.Metadata))
         Dim gps As Metadata_lite.GPS = Metadata_lite.GPSinfo(md.Metadata)

@@ -1,0 +1,105 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Threading
+Imports PhotoMerge
+Imports Xunit
+Imports S = PhotoMerge.My.MySettings
+
+Public Class PM_Form1Tests
+
+    <Fact>
+    Public Sub Form1_Opens_AndLanguageItemsSwitchTheWindow()
+        Using f As Form1 = OtevriForm1()
+            Assert.Equal(8, f.ComboBox1.Items.Count)
+            Assert.Equal("The folder does not exist", funkce.Msg(72))
+            Dim anglicky As String = f.Label2.Text
+            Try
+                f.CZČeskyToolStripMenuItem.PerformClick()
+                Assert.Equal("cs", Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName)
+                Assert.NotEqual(anglicky, f.Label2.Text)
+                Assert.True(f.CZČeskyToolStripMenuItem.Checked)
+                Assert.NotEqual("The folder does not exist", funkce.Msg(72))
+                f.ENEnglishToolStripMenuItem.PerformClick()
+                Assert.Equal(anglicky, f.Label2.Text)
+                Assert.Equal("en", S.Default.Language)
+            Finally
+                S.Default.Language = ""
+                Thread.CurrentThread.CurrentUICulture = New CultureInfo("en")
+                funkce.MsgRead("en")
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MapPlacement_EnablesFitOnlyBesideThePhoto_AndSizeOnlyWhenNotFitted()
+        Using f As Form1 = OtevriForm1()
+            f.Expando_maps.Enabled = True
+            f.RadioButton18.Checked = True
+            f.CheckBox27.Checked = True
+            Assert.True(f.CheckBox27.Enabled)
+            Assert.False(f.VelikostCtrl1.Enabled)
+            f.CheckBox27.Checked = False
+            Assert.True(f.VelikostCtrl1.Enabled)
+            f.CheckBox27.Checked = True
+            f.RadioButton17.Checked = True
+            Assert.False(f.CheckBox27.Enabled)
+            Assert.True(f.VelikostCtrl1.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextLoad_BuildsTheCaptionFromExifFileAgeAndPlace()
+        Using f As Form1 = OtevriForm1()
+            f.TextBox10.Text = "Trip"
+            f.CheckBox5.Checked = True
+            f.CheckBox15.Checked = True
+            f.CheckBox16.Checked = True
+            f.CheckBox28.Checked = True
+            f.CheckBox29.Checked = True
+            f.ComboBox2.SelectedIndex = 0
+            funkce.Childrens.Clear()
+            funkce.Childrens.Add(New ChildrenData With {.Name = "Eva", .DateOfBirth = New Date(2017, 3, 1)})
+            Volej(f, "ZobrazDeti")
+            f.FlatComboBox1.SelectedIndex = 0
+            f.FlatComboBox3.SelectedIndex = 1
+            S.Default.Texty_Childrens_format = 0
+            f.CheckBox21.Checked = True
+
+            Dim tabulka As dbfoto.fotodataDataTable = CType(Volej(f, "TextLoad", Data("exif_mm.jpg")), dbfoto.fotodataDataTable)
+
+            Dim radek As dbfoto.fotodataRow = CType(tabulka.Rows(0), dbfoto.fotodataRow)
+            Assert.Equal(50.0918D, Math.Round(radek.GPS_lat, 4))
+            Assert.Equal("Trip, 1.5.2019, 1/125, 14/5, ", radek.text.Substring(0, 29))
+            Assert.Contains(", exif_mm, 0kB, 2 years, [Prague, Czechia]", radek.text)
+            funkce.Childrens.Clear()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BilyOkraj_PadsThePageToThePrintRatio_ForLandscapeAndPortrait()
+        Using f As Form1 = OtevriForm1()
+            f.CheckBox12.Checked = True
+            f.RadioButton6.Checked = True
+            For Each foto As Size In New Size() {New Size(300, 240), New Size(240, 300)}
+                Using bmp As New Bitmap(foto.Width, foto.Height)
+                    Dim bo As m_bo = CType(Volej(f, "BilyOkraj", bmp, Size.Empty, 0.0!), m_bo)
+                    Dim strana As Size = CType(Volej(f, "TotalSize", bmp, Size.Empty, 0.0!, bo, Nothing), Size)
+                    Assert.Equal(360, Math.Max(strana.Width, strana.Height))
+                    Assert.Equal(240, Math.Min(strana.Width, strana.Height))
+                    Assert.Equal(2, bo.Orientace)
+                End Using
+            Next
+            f.CheckBox4.Checked = True
+            f.NumericUpDown5.Value = 10
+            Using bmp As New Bitmap(240, 300)
+                Dim bo As m_bo = CType(Volej(f, "BilyOkraj", bmp, New Size(10, 10), 0.0!), m_bo)
+                Assert.Equal(CInt(1.65 * 260 - 320), bo.Velikost.Height)
+            End Using
+            f.CheckBox12.Checked = False
+            Using bmp As New Bitmap(300, 240)
+                Assert.Equal(Size.Empty, CType(Volej(f, "BilyOkraj", bmp, Size.Empty, 0.0!), m_bo).Velikost)
+            End Using
+        End Using
+    End Sub
+
+End Class
