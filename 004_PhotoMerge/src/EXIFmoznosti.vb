@@ -113,7 +113,7 @@ Public Class EXIFmoznosti
         Dim exifTags As New ArrayList
         dgv.EndEdit()
 
-        My.Settings.CustomEXIFNames = ""
+        If dt.Rows.Count > 0 Then My.Settings.CustomEXIFNames = ""
         ' The setting is rebuilt from scratch, one "ID;Name|" per named tag, e.g. "306;Shot|".
         For Each Zvoleny_Exif_Zaznam As dbfoto.exifdataRow In dt.Select("ExifCustomName <> ''")
             My.Settings.CustomEXIFNames &= String.Format("{0};{1}|", Zvoleny_Exif_Zaznam.ExifID, Zvoleny_Exif_Zaznam.ExifCustomName)

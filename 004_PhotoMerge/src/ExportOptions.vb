@@ -125,8 +125,8 @@ Public Class ExportOptions
 
     Private Sub Export(ByVal typ As String)
         typ = Trim(UCase(typ))
-        Dim cnDB As New OleDbConnection
-        Dim cmdDB As New OleDbCommand
+        Dim cnDB As OleDbConnection = Nothing
+        Dim cmdDB As OleDbCommand = Nothing
         Dim savetext As String
         Dim err As Boolean
         Dim arraydata As ArrayList
@@ -158,7 +158,7 @@ Public Class ExportOptions
 
         ' Jet 4.0 writes Excel 97-2003 workbooks and runs in 32-bit processes only.
         sOpenExcelConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & soubor & ";Extended Properties=Excel 8.0;"
-        cnDB.ConnectionString = sOpenExcelConn
+        If typ = "XLS" Then cnDB = New OleDbConnection(sOpenExcelConn) : cmdDB = New OleDbCommand
         'delete excel file if exist
         Try
             ' Every failing stage only sets err and the export carries on, so a partial file may
@@ -662,7 +662,7 @@ Public Class ExportOptions
     Private Function NahledFileName(ByVal f As String) As String
         ' Only the first dot gets the suffix. In the photo's own folder, "photo.jpg" becomes
         ' "_nahledy\photo_tn.jpg" and "a.b.jpg" becomes "_nahledy\a_tn.b.jpg".
-        Return Path.GetDirectoryName(f) & "\" & AdresarNahledu & "\" & Replace(Path.GetFileName(f), ".", "_tn.", 1, 1)
+        Return Path.Combine(Path.GetDirectoryName(f), AdresarNahledu, Replace(Path.GetFileName(f), ".", "_tn.", 1, 1))
     End Function
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked

@@ -123,9 +123,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Function GetPocetSouboru() As Integer
         If Directory.Exists(TextBox1.Text) Then
-            ' A three-letter extension pattern also matches longer extensions that begin with JPG,
-            ' case-insensitively, but not ".jpeg" files, and subfolders are not searched.
-            Dim Pocet As Integer = Directory.GetFiles(TextBox1.Text, "*.JPG", SearchOption.TopDirectoryOnly).Length
+            ' The ".jpg" extension is matched case-insensitively (as "*.JPG" on Windows), not ".jpeg",
+            ' and subfolders are not searched.
+            Dim Pocet As Integer = Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).Length
             Return Pocet
         Else
             Return 0

@@ -255,15 +255,15 @@ Partial Public Class Form1
 
                 ' Only the page width grows. The photo keeps its position, so the extra width
                 ' lands on the right.
-                If width < My.Settings.JPG_min_width Then
-                    sizeobr.Width = My.Settings.JPG_min_width
+                If sizeobr.Width < TextBox4.Text Then
+                    sizeobr.Width = TextBox4.Text
                 End If
 
                 bmp_fin = New Bitmap(sizeobr.Width, sizeobr.Height)
 
                 'rozlišení na stránce
                 Rozliseni = NastavRozliseni(bmp_OrginalFoto.HorizontalResolution, bmp_OrginalFoto.VerticalResolution, dbfr.fullpath)
-                bmp_fin.SetResolution(Rozliseni.x, Rozliseni.y)
+                If Rozliseni.x > 0 And Rozliseni.y > 0 Then bmp_fin.SetResolution(Rozliseni.x, Rozliseni.y)
                 'objekt pro vykreslování
                 gr = Graphics.FromImage(bmp_fin)
                 'barvička

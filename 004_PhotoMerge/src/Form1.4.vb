@@ -509,6 +509,7 @@ Partial Public Class Form1
         End Try
         'Efekty
         Try
+            CheckBox20.Checked = My.Settings.Efekty_enabled
             TxtEfekty.Stin_Checked = My.Settings.Efekty_stin_checked
             TxtEfekty.Stin_Color = Color.FromArgb(My.Settings.Efekty_stin_color)
             TxtEfekty.Stin_Posun = My.Settings.Efekty_stin_posun

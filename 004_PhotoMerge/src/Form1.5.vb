@@ -56,7 +56,7 @@ Partial Public Class Form1
                 .Barvy_zarovnani = ContentAlignmentPicker1.Value
 
                 'ulozeni nastaveni efektu
-                .Efekty_enabled = TxtEfekty.Stin_Checked
+                .Efekty_enabled = CheckBox20.Checked
                 .Efekty_okraj_color = TxtEfekty.Okraj_Color.ToArgb
                 .Efekty_okraj_checked = TxtEfekty.Okraj_Checked
                 .Efekty_okraj_sirka = TxtEfekty.Okraj_Sirka
@@ -211,6 +211,7 @@ Partial Public Class Form1
         FormatDatumu = form.FormatDatumu
 
         My.Settings.Texty_FormatDatumu = Me.FormatDatumu
+        TxtNahled()
     End Sub
 
     ''' <summary>
@@ -459,15 +460,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' One handler for every caption input, so any change rebuilds the preview text.
     ''' </summary>
-    Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged, CheckBox5.CheckedChanged, CheckBox13.CheckedChanged, CheckBox24.CheckedChanged, CheckBox25.CheckedChanged, CheckBox15.CheckedChanged, CheckBox16.CheckedChanged, CheckBox21.CheckedChanged, CheckBox26.CheckedChanged
+    Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged, TextBox3.TextChanged, CheckBox5.CheckedChanged, CheckBox13.CheckedChanged, CheckBox24.CheckedChanged, CheckBox25.CheckedChanged, CheckBox15.CheckedChanged, CheckBox16.CheckedChanged, CheckBox21.CheckedChanged, CheckBox26.CheckedChanged
         TxtNahled()
     End Sub
 
     Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckedListBox1.SelectedIndexChanged
         TxtNahled()
         ' Move-up works only below the first item, and move-down only above the last.
-        PictureBox7.Enabled = CheckedListBox1.SelectedIndex > 0
-        PictureBox1.Enabled = CheckedListBox1.SelectedIndex < CheckedListBox1.Items.Count - 1
+        PictureBox1.Enabled = CheckedListBox1.SelectedIndex > 0
+        PictureBox7.Enabled = CheckedListBox1.SelectedIndex < CheckedListBox1.Items.Count - 1
     End Sub
 
     ''' <summary>

@@ -557,6 +557,7 @@ GetFoto:
             Else
                 ' Without a chosen photo, the built-in sample image is written to the same preview
                 ' file.
+                PreviewPhotoFileOriginalFilename = PreviewPhotoFile
                 My.Resources.profily_img.default_profil.Save(PreviewPhotoFile, cod, ep)
             End If
         Catch ex As Exception
@@ -568,7 +569,7 @@ GetFoto:
         Try
             ' A missing folder or an index out of range is swallowed, and the empty string is
             ' returned.
-            ret = Directory.GetFiles(TextBox1.Text, "*.JPG", SearchOption.TopDirectoryOnly)(PreviewPhotoSelectedIndex)
+            ret = Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase))(PreviewPhotoSelectedIndex)
             ret = System.IO.Path.GetFullPath(ret)
         Catch ex As Exception
         End Try

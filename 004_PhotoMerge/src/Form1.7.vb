@@ -99,6 +99,7 @@ Partial Public Class Form1
             ' its position.
             Childrens.Remove(CType(LBI_Deti.Tag, ChildrenData))
             ZobrazDeti()
+            TxtNahled()
         Catch ex As Exception
 
         End Try
@@ -438,7 +439,7 @@ Partial Public Class Form1
                 err.SetError(TextBox2, CStr(Msg.Item(88)))
                 ' Creating the missing output folder does not start watching. The button has to be
                 ' pressed again.
-                If MsgBox(Msg.Item(92), MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                If TextBox2.Text <> "" AndAlso MsgBox(Msg.Item(92), MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     IO.Directory.CreateDirectory(TextBox2.Text)
                 End If
             End If
@@ -496,8 +497,8 @@ Partial Public Class Form1
         ch.Name = name_tb.Text
         ch.DateOfBirth = calendar.Value
         Childrens.Add(ch)
-        FlatComboBox1.Items.Add(ch.Name)
-        FlatComboBox1.SelectedValue = ch.Name
+        ZobrazDeti()
+        FlatComboBox1.SelectedIndex = Childrens.Count - 1
     End Sub
 
     Private Sub auto_folder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles auto_folder.CheckedChanged
@@ -549,7 +550,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         Dim formular = New EditEXIFNames
-        formular.Show()
+        formular.ShowDialog(Me)
     End Sub
 
     Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles display_map_chb.CheckedChanged

@@ -532,7 +532,7 @@ Public Class Orientace
         lv_exif.Items.Clear()
 
         sr = New StreamReader(inf.ImagePath)
-        Dim imgSource As Bitmap = System.Drawing.Image.FromStream(sr.BaseStream)
+        Dim imgSource As Bitmap = System.Drawing.Image.FromFile(inf.ImagePath)
 
         Dim exiff As New ExifReader.ExifReader(imgSource)
         Dim data As ExifReader.ExifReader.EXIFzaznam

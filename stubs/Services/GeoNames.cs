@@ -1,6 +1,7 @@
 // Stand-in for the BenjaminSchroeter.GeoNames client of the geonames.org web service, which needs the internet.
 // It answers from gazetteer.csv next to this assembly (Id;Name;ParentId;Latitude;Longitude;Elevation): Earth, continents,
-// countries, regions and, under them, places with coordinates and elevation in metres. The nearest place answers.
+// countries, regions and, under them, places with coordinates and elevation in metres. The nearest place answers; as the
+// service at sea, none (null) farther than 300 km, e.g. at 0,0 for a photo without GPS.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -37,7 +38,8 @@ namespace BenjaminSchroeter.GeoNames
         private static readonly List<Geoname> Places = Load();
 
         public static Geoname FindNearby(decimal lat, decimal lng, GeoNamesDataStyle style) =>
-            Places.OrderBy(p => Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value)).First();
+            Places.OrderBy(p => Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value))
+                .FirstOrDefault(p => Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value) * 6371 < 300);
 
         public static int GetElevation(decimal lat, decimal lng, ElevationModel model) => FindNearby(lat, lng, GeoNamesDataStyle.Full).Elevation;
 

@@ -12,6 +12,8 @@ Friend Module PM_Okno
         Dim f As New Form1
         f.Show()
         Application.DoEvents()
+        ' Under Mono, Dispose raises FormClosing, which saves the settings when this box is ticked.
+        f.CheckBox6.Checked = False
         Return f
     End Function
 
