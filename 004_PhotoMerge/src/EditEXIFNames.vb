@@ -124,6 +124,7 @@ Public Class EditEXIFNames
 
     Private Sub ZmenaJazyka()
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+        dg.DataSource = Nothing
         ds.Tables(0).Rows.Clear()
         Dim col() As String
         Dim dr As DataRow
@@ -208,6 +209,7 @@ Public Class EditEXIFNames
         Catch ex As Exception
             MsgBox(funkce.Msg.Item(73) & ", " & funkce.Msg.Item(8) & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, funkce.Msg.Item(73))
         End Try
+        dg.DataSource = ds.Tables(0).DefaultView
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub

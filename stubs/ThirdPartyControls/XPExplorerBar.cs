@@ -62,7 +62,8 @@ namespace XPExplorerBar
 
         public void BeginInit() { }
 
-        public void EndInit() { PerformLayout(); }
+        // The designer calls EndInit while layout is suspended, and ResumeLayout(false) would drop a PerformLayout.
+        public void EndInit() { OnLayout(new LayoutEventArgs(this, null)); }
 
         protected override void OnLayout(LayoutEventArgs levent)
         {
