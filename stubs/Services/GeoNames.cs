@@ -37,9 +37,12 @@ namespace BenjaminSchroeter.GeoNames
     {
         private static readonly List<Geoname> Places = Load();
 
-        public static Geoname FindNearby(decimal lat, decimal lng, GeoNamesDataStyle style) =>
-            Places.OrderBy(p => Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value))
-                .FirstOrDefault(p => Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value) * 6371 < 300);
+        public static Geoname FindNearby(decimal lat, decimal lng, GeoNamesDataStyle style)
+        {
+            var nearest = Places.Select(p => new { Place = p, Km = 6371 * Distance((double)lat, (double)lng, p.Latitude.Value, p.Longitude.Value) })
+                .OrderBy(x => x.Km).First();
+            return nearest.Km < 300 ? nearest.Place : null;
+        }
 
         public static int GetElevation(decimal lat, decimal lng, ElevationModel model) => FindNearby(lat, lng, GeoNamesDataStyle.Full).Elevation;
 
