@@ -13,6 +13,7 @@ Public Class VeldeTecTests
         menu.MenuItems.Add(item)
         skinner.SetBackColorStyle(item, Globals.BackColorStyles.SolidColor)
         skinner.SetBackColor(item, Color.White)
+        skinner.SetHiLiteColor(item, Color.Orange)
         skinner.SetMenuBarItemFillStyle(item, Globals.MenuBarItemFillStyles.UseBarColor)
         skinner.SetMenuIconStyle(item, Globals.IconStyle.SelectColorImage)
         skinner.SetMenuStyle(item, Globals.MenuStyles.Image)
@@ -24,7 +25,8 @@ Public Class VeldeTecTests
             Raise(item, "OnMeasureItem", measure)
             Assert.True(measure.ItemHeight > 0 AndAlso measure.ItemWidth > 0)
             Raise(item, "OnDrawItem", New DrawItemEventArgs(g, SystemFonts.MenuFont, New Rectangle(0, 0, 200, measure.ItemHeight), 0, DrawItemState.Selected))
-            Assert.NotEqual(Color.Transparent.ToArgb, bmp.GetPixel(100, 2).ToArgb)
+            ' A selected Custom item is filled with its highlight colour.
+            Assert.Equal(Color.Orange.ToArgb, bmp.GetPixel(150, 2).ToArgb)
         End Using
     End Sub
 
