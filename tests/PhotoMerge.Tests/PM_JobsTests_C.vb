@@ -111,6 +111,8 @@ Public Class PM_JobsTests_C
         Using f As Form1 = OtevriForm1()
             Assert.Contains(Application.ProductName & " - Captions, frames, borders and maps for batches of photos", f.aboutbox.Text)
             Assert.Contains(funkce.Msg(16) & Application.ProductVersion, f.aboutbox.Text)
+            ' PhotoMerge.exe's product version, which the About text shows when it runs.
+            Assert.Equal("2.0.0", GetType(Form1).Assembly.GetCustomAttribute(Of System.Reflection.AssemblyInformationalVersionAttribute)().InformationalVersion)
             Assert.Contains("Copyright: Copyright © PhotoMerge developers", f.aboutbox.Text)
         End Using
     End Sub
