@@ -553,7 +553,9 @@ Partial Public Class Form1
 
             FormatDatumu = My.Settings.Texty_FormatDatumu
 
+            nacitani = True
             Me.ComboBox1.SelectedIndex = My.Settings.Paths_profil
+            nacitani = False
             Me.ComboBox2.SelectedIndex = My.Settings.Texty_EXIF_separator
 
             Dim ch As New ChildrenData

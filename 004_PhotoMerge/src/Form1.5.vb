@@ -271,6 +271,7 @@ Partial Public Class Form1
 
                     PomStr = Hodnota.ToString(Me.FormatDatumu)
                 End If
+                If CheckBox19.Checked Then PomStr = System.Text.RegularExpressions.Regex.Replace(PomStr, " {2,}", " ")
             End If
             If Me.CheckBox13.Checked Then
                 ' The label uses the tag name, not the custom name shown in the list.
@@ -431,12 +432,14 @@ Partial Public Class Form1
                 CheckBox11.Checked = True
                 PovolitPrvky(False)
             Case Profily.Vlastni
-                CheckBox7.Checked = False
-                CheckBox8.Checked = False
-                CheckBox9.Checked = False
-                CheckBox10.Checked = False
-                CheckBox12.Checked = False
-                CheckBox11.Checked = False
+                If Not nacitani Then
+                    CheckBox7.Checked = False
+                    CheckBox8.Checked = False
+                    CheckBox9.Checked = False
+                    CheckBox10.Checked = False
+                    CheckBox12.Checked = False
+                    CheckBox11.Checked = False
+                End If
                 PovolitPrvky(True)
         End Select
         ' Either a full preview render or only the template refresh runs, never both.

@@ -41,6 +41,10 @@ Partial Public Class Form1
     Dim chyby As Boolean = False
     Dim running As Boolean = False
     Dim break As Boolean = False
+    ''' <summary>
+    ''' True while CfgRead selects the saved profile, so a Custom profile keeps the saved options.
+    ''' </summary>
+    Dim nacitani As Boolean = False
 
     Dim profil As funkce.Profily = funkce.Profily.PhotoMerge1
 

@@ -75,6 +75,23 @@ Public Class PM_Form1Tests
         End Using
     End Sub
 
+    ' padded.jpg is exif_ii.jpg with the camera model "  EOS  R6 ".
+    <Fact>
+    Public Sub TextLoad_TakesNeedlessSpacesOutOfExifValues_OnlyWithRemoveSpacesTicked()
+        Using f As Form1 = OtevriForm1()
+            Dim popisek = Function() CType(CType(Volej(f, "TextLoad", Data("padded.jpg")), dbfoto.fotodataDataTable).Rows(0), dbfoto.fotodataRow).text
+            f.CheckBox5.Checked = True
+            Try
+                f.CheckBox19.Checked = False
+                Assert.Contains(", EOS  R6", popisek())
+                f.CheckBox19.Checked = True
+                Assert.Contains(", EOS R6", popisek())
+            Finally
+                f.CheckBox19.Checked = True
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BilyOkraj_PadsThePageToThePrintRatio_ForLandscapeAndPortrait()
         Using f As Form1 = OtevriForm1()

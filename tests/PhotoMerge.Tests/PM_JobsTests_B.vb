@@ -25,6 +25,25 @@ Public Class PM_JobsTests_B
         Return CType(CType(Volej(f, "TextLoad", Data(foto)), dbfoto.fotodataDataTable).Rows(0), dbfoto.fotodataRow)
     End Function
 
+    <Fact>
+    Public Sub CustomProfile_ComesBackAtTheNextStartWithTheOptionsItWasSavedWith()
+        Dim z As Dictionary(Of String, Object) = Zaloha()
+        Try
+            Using f As Form1 = OtevriForm1()
+                f.ComboBox1.SelectedIndex = funkce.Profily.Vlastni
+                f.CheckBox8.Checked = True
+                f.CheckBox7.Checked = True
+                Volej(f, "CfgWrite")
+            End Using
+            Using f As Form1 = OtevriForm1()
+                Assert.Equal(CInt(funkce.Profily.Vlastni), f.ComboBox1.SelectedIndex)
+                Assert.True(f.CheckBox8.Checked AndAlso f.CheckBox7.Checked AndAlso f.CheckBox8.Enabled)
+            End Using
+        Finally
+            Obnov(z)
+        End Try
+    End Sub
+
     ' noexif.jpg has no resolution, which Mono reads as 0 dpi.
     <Fact>
     Public Sub BatchRun_WritesAPagePerPhoto_LogsEach_KeepsOldFilesAndAsksForTheShutDown()
