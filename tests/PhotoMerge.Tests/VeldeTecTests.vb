@@ -30,6 +30,49 @@ Public Class VeldeTecTests
         End Using
     End Sub
 
+    ' An item draws the icon of the image list it was given, also when its skinner has no list
+    ' and when another form's skinner has one.
+    <Fact>
+    Public Sub SkinnedMenuItem_DrawsTheIconOfItsOwnImageList()
+        Dim skinner As New MiriMexSkinner(New System.ComponentModel.Container)
+        Dim item As MenuItem = IkonaPolozka(skinner)
+        Assert.Equal(Color.Red.ToArgb, CType(MiriMexSkinner.GetMenuItemPicture(item), Bitmap).GetPixel(8, 8).ToArgb)
+        Assert.Equal(Color.Red.ToArgb, Kresli(item, DrawItemState.None).GetPixel(11, 11).ToArgb)
+
+        Dim jiny As New MiriMexSkinner(New System.ComponentModel.Container)
+        jiny.ImageList = Seznam(Color.Blue)
+        item = IkonaPolozka(New MiriMexSkinner(New System.ComponentModel.Container))
+        Assert.Equal(Color.Red.ToArgb, Kresli(item, DrawItemState.None).GetPixel(11, 11).ToArgb)
+    End Sub
+
+    Private Shared Function IkonaPolozka(ByVal skinner As MiriMexSkinner) As MenuItem
+        Dim item As New MenuItem("Rotate")
+        Dim menu As New ContextMenu(New MenuItem() {item})
+        skinner.SetMenuItemImageList(item, Seznam(Color.Red))
+        skinner.SetImageIndex(item, 0)
+        Return item
+    End Function
+
+    ' A 16x16 icon with a transparent edge around a square of the colour.
+    Private Shared Function Seznam(ByVal barva As Color) As ImageList
+        Dim ikona As New Bitmap(16, 16)
+        Using g As Graphics = Graphics.FromImage(ikona), b As New SolidBrush(barva)
+            g.FillRectangle(b, 4, 4, 8, 8)
+        End Using
+        Dim ikony As New ImageList With {.ColorDepth = ColorDepth.Depth32Bit}
+        ikony.Images.Add(ikona)
+        Return ikony
+    End Function
+
+    Private Shared Function Kresli(ByVal item As MenuItem, ByVal stav As DrawItemState) As Bitmap
+        Dim bmp As New Bitmap(200, 24)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.Magenta)
+            Raise(item, "OnDrawItem", New DrawItemEventArgs(g, SystemFonts.MenuFont, New Rectangle(0, 0, 200, 24), 0, stav))
+        End Using
+        Return bmp
+    End Function
+
     Private Shared Sub Raise(ByVal item As MenuItem, ByVal method As String, ByVal e As EventArgs)
         GetType(MenuItem).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, New Object() {e})
     End Sub

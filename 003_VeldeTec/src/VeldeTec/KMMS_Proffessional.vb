@@ -123,34 +123,33 @@ Namespace VeldeTec
         '''''''''''''''''''''''''    Expose Properties    '''''''''''''''''''''''''''
         Public Shared m_MenuInfo As New Hashtable
         ''' <summary>
-        ''' Every field in this region, including the m_MenuInfo table above, is Shared. All
-        ''' instances of the component on all forms read and write the same values, so setting a
-        ''' property on one changes it for every other.
+        ''' Only the m_MenuInfo table above, keyed by menu item, is Shared. The fields below belong
+        ''' to each instance, so the component on one form keeps its settings apart from another's.
         ''' </summary>
-        Public Shared m_ImageList As ImageList
+        Public m_ImageList As ImageList
         ''' <summary>
         ''' No initializer, so the zero value of MenuBarItemFillStyles is the component-wide
         ''' default.
         ''' </summary>
-        Public Shared m_MenuBarItemFillStyle As MenuBarItemFillStyles ' Default
-        Public Shared m_IconStyle As IconStyle = IconStyle.IconNone
+        Public m_MenuBarItemFillStyle As MenuBarItemFillStyles ' Default
+        Public m_IconStyle As IconStyle = IconStyle.IconNone
 
         ''' <summary>
         ''' GetMenuStyle returns this value rather than MenuInfo.mnuStyle, so this default is the
         ''' one that shows.
         ''' </summary>
-        Public Shared m_MenuStyle As MenuStyles = MenuStyles.Office2003_XPOliveGreen
-        Public Shared m_ShadowUnderMenuBarItem As Boolean = True
-        Public Shared m_MenuBarItemShadowColor As Color = SystemColors.GrayText
-        Public Shared m_MenuBarColor As Color = Color.LightSeaGreen
-        Public Shared m_MenuItemBackColor As Color = Color.White
-        Public Shared m_MenuItemGrColorRight As Color = Color.White
-        Public Shared m_MenuItemGrColorLeft As Color = Color.White
-        Public Shared m_MenuItemBackColorStyle As BackColorStyles = BackColorStyles.DefaultColor
-        Public Shared m_MenuItemGradientStyle As LinearGradientMode = LinearGradientMode.Horizontal
-        Public Shared m_MenuBorderColor As Color = Color.DarkBlue
-        Public Shared m_CheckBoxBackColor As Color = Color.LightBlue
-        Public Shared m_CheckBoxHiLiteColor As Color = Color.LightSteelBlue
+        Public m_MenuStyle As MenuStyles = MenuStyles.Office2003_XPOliveGreen
+        Public m_ShadowUnderMenuBarItem As Boolean = True
+        Public m_MenuBarItemShadowColor As Color = SystemColors.GrayText
+        Public m_MenuBarColor As Color = Color.LightSeaGreen
+        Public m_MenuItemBackColor As Color = Color.White
+        Public m_MenuItemGrColorRight As Color = Color.White
+        Public m_MenuItemGrColorLeft As Color = Color.White
+        Public m_MenuItemBackColorStyle As BackColorStyles = BackColorStyles.DefaultColor
+        Public m_MenuItemGradientStyle As LinearGradientMode = LinearGradientMode.Horizontal
+        Public m_MenuBorderColor As Color = Color.DarkBlue
+        Public m_CheckBoxBackColor As Color = Color.LightBlue
+        Public m_CheckBoxHiLiteColor As Color = Color.LightSteelBlue
 
 
 #End Region
@@ -297,15 +296,15 @@ Namespace VeldeTec
         <Browsable(False), DefaultValue(GetType(Image), Nothing)> _
         Public Shared Function GetBarImage(ByVal menu_item As MenuItem) As Image
             If Not IsNothing(GetMenuInfo(menu_item).imgList) Then
-                ' The per-item list only gates this branch. The pixels come from the Shared
-                ' m_ImageList, which must be set and must hold an image at imgIndex, or the
-                ' indexer throws.
+                ' The pixels come from the per-item list, which must hold an image at imgIndex, or
+                ' the indexer throws.
                 If GetMenuInfo(menu_item).imgIndex > -1 Then
                     Dim bm As New Bitmap(16, 16)
                     Dim gr As Graphics = Graphics.FromImage(bm)
                     ' The source is drawn at its own size from the top-left corner, and anything
                     ' outside the 16x16 canvas is cut off.
-                    gr.DrawImage(m_ImageList.Images(GetMenuInfo(menu_item).imgIndex), 0, 0)
+                    gr.DrawImage(GetMenuInfo(menu_item).imgList.Images(GetMenuInfo(menu_item).imgIndex), 0, 0)
+                    gr.Dispose()
                     ' The top-left pixel is taken as the background key. For example, an opaque
                     ' white corner makes every white pixel transparent. A corner that is already
                     ' transparent leaves the bitmap as drawn.
@@ -319,6 +318,7 @@ Namespace VeldeTec
                 Dim bm As New Bitmap(16, 16)
                 Dim gr As Graphics = Graphics.FromImage(bm)
                 gr.DrawImage(GetMenuInfo(menu_item).SideBarImage, 0, 0)
+                gr.Dispose()
                 If bm.GetPixel(0, 0).A > 0 Then bm.MakeTransparent(bm.GetPixel(0, 0))
                 Return bm
             End If
@@ -433,7 +433,7 @@ Namespace VeldeTec
         <Browsable(False), _
             DefaultValue(GetType(Color), Nothing)> _
         Function GetMenuBarMenuItemShadowColor(ByVal menu_item As MenuItem) As Color
-            ' The shared Color is never Nothing, so the component-wide shadow colour always wins.
+            ' The Color is never Nothing, so the component-wide shadow colour always wins.
             If Not IsNothing(m_MenuBarItemShadowColor) Then Return m_MenuBarItemShadowColor
             Return GetMenuInfo(menu_item).MBMItemSCol
         End Function
@@ -483,7 +483,7 @@ Namespace VeldeTec
         <Browsable(False), _
        DefaultValue(GetType(MenuBarItemFillStyles), Nothing)> _
   Function GetMenuBarItemFillStyle(ByVal menu_item As MenuItem) As MenuBarItemFillStyles
-            ' This is an enum, so the shared fill style is always returned.
+            ' This is an enum, so the component-wide fill style is always returned.
             If Not IsNothing(m_MenuBarItemFillStyle) Then Return m_MenuBarItemFillStyle
             Return GetMenuInfo(menu_item).MenuBarItemFillStyle
         End Function
@@ -583,10 +583,9 @@ Namespace VeldeTec
         <Category("Appearance"), DefaultValue(GetType(Font), Nothing)> _
         Sub SetHiLiteFont(ByVal menu_item As MenuItem, ByVal menuhilite_font As Font)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            ' The comparison is against the normal MenuFont, not HiliteFont. A highlight font
-            ' equal to the item's normal font is not stored, and the earlier highlight font stays
-            ' in effect.
-            If menu_info.MenuFont.Equals(menuhilite_font) = False Then
+            ' An equal font is not reassigned. Equals is called on the stored highlight font, so
+            ' that font must not be Nothing.
+            If menu_info.HiliteFont.Equals(menuhilite_font) = False Then
                 menu_info.HiliteFont = menuhilite_font
             End If
             AddOrRemoveIfNecessary(menu_item, menu_info)
@@ -674,7 +673,7 @@ Namespace VeldeTec
         ' Bar Color
         <Browsable(False), DefaultValue(GetType(Color), Nothing)> _
         Function GetBarColor(ByVal menu_item As MenuItem) As Color
-            ' Colors are value types, so the shared bar colour is always returned.
+            ' Colors are value types, so the component-wide bar colour is always returned.
             If Not IsNothing(m_MenuBarColor) Then Return m_MenuBarColor
             Return GetMenuInfo(menu_item).m_BarColor
         End Function
@@ -753,8 +752,8 @@ Namespace VeldeTec
         ' Border_Color
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
         Function GetBorderColor(ByVal menu_item As MenuItem) As Color
-            ' The shared border colour is always returned. Per-item Border_Color is stored but not
-            ' read here.
+            ' The component-wide border colour is always returned. Per-item Border_Color is stored
+            ' but not read here.
             If Not IsNothing(m_MenuBorderColor) Then Return m_MenuBorderColor
             Return GetMenuInfo(menu_item).Border_Color
         End Function
@@ -787,7 +786,7 @@ Namespace VeldeTec
         ' CheckBoxBackColor
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
         Function GetCheckBoxBackColor(ByVal menu_item As MenuItem) As Color
-            ' The shared check-box back colour is always returned.
+            ' The component-wide check-box back colour is always returned.
             If Not IsNothing(m_CheckBoxBackColor) Then Return m_CheckBoxBackColor
             Return GetMenuInfo(menu_item).ChkBoxBack_Color
         End Function
@@ -818,7 +817,7 @@ Namespace VeldeTec
         ' CheckBoxHiLiteColor
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
         Function GetCheckBoxHiLiteColor(ByVal menu_item As MenuItem) As Color
-            ' The shared check-box highlight colour is always returned.
+            ' The component-wide check-box highlight colour is always returned.
             If Not IsNothing(m_CheckBoxHiLiteColor) Then Return m_CheckBoxHiLiteColor
             Return GetMenuInfo(menu_item).ChkBoxHiLite_Color
         End Function
@@ -850,7 +849,7 @@ Namespace VeldeTec
         ' Background Color
         <Category("Appearance"), DefaultValue(GetType(Color), Nothing), Browsable(False)> _
         Function GetBackColor(ByVal menu_item As MenuItem) As Color
-            ' The shared back colour is always returned.
+            ' The component-wide back colour is always returned.
             If Not IsNothing(m_MenuItemBackColor) Then Return m_MenuItemBackColor
             Return GetMenuInfo(menu_item).Back_Color
         End Function
@@ -868,7 +867,7 @@ Namespace VeldeTec
         ' Background GrColor1
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
         Function GetGradientBackColorRight(ByVal menu_item As MenuItem) As Color
-            ' "Right" maps to Back_GrColor1. The shared right colour is always returned.
+            ' "Right" maps to Back_GrColor1. The component-wide right colour is always returned.
             If Not IsNothing(m_MenuItemGrColorRight) Then Return m_MenuItemGrColorRight
             Return GetMenuInfo(menu_item).Back_GrColor1
         End Function
@@ -889,7 +888,7 @@ Namespace VeldeTec
         ' Background GrColor2
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
         Function GetGradientBackColorLeft(ByVal menu_item As MenuItem) As Color
-            ' "Left" maps to Back_GrColor2. The shared left colour is always returned.
+            ' "Left" maps to Back_GrColor2. The component-wide left colour is always returned.
             If Not IsNothing(m_MenuItemGrColorLeft) Then Return m_MenuItemGrColorLeft
             Return GetMenuInfo(menu_item).Back_GrColor2
         End Function
@@ -908,7 +907,7 @@ Namespace VeldeTec
         ' BackColorStyle
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(BackColorStyles), Nothing)> _
         Function GetBackColorStyle(ByVal menu_item As MenuItem) As BackColorStyles
-            ' This is an enum, so the shared back-colour style is always returned.
+            ' This is an enum, so the component-wide back-colour style is always returned.
             If Not IsNothing(m_MenuItemBackColorStyle) Then Return m_MenuItemBackColorStyle
             Return GetMenuInfo(menu_item).BackColor_Style
         End Function
@@ -926,7 +925,7 @@ Namespace VeldeTec
         ' BackColorGradientMode
         <Browsable(False), Category("Appearance"), DefaultValue(GetType(LinearGradientMode), Nothing)> _
         Function GetBackColorGradientMode(ByVal menu_item As MenuItem) As LinearGradientMode
-            ' This is an enum, so the shared gradient mode is always returned.
+            ' This is an enum, so the component-wide gradient mode is always returned.
             If Not IsNothing(m_MenuItemGradientStyle) Then Return m_MenuItemGradientStyle
             Return GetMenuInfo(menu_item).BackColor_GrMode
         End Function
@@ -1010,12 +1009,12 @@ Namespace VeldeTec
         ''' <summary>
         ''' Returns the list icon when a per-item list is recorded and the index is above -1.
         ''' Otherwise it returns the side-bar image, which may be Nothing. As in GetBarImage, the
-        ''' pixels come from m_ImageList, which must be set and must hold that index.
+        ''' per-item list must hold that index.
         ''' </summary>
         Public Shared Function GetMenuItemPicture(ByVal menu_item As MenuItem) As Image
             Dim mi As MenuInfo = GetMenuInfo(menu_item)
             If Not IsNothing(mi.imgList) Then
-                If mi.imgIndex > -1 Then Return m_ImageList.Images(mi.imgIndex)
+                If mi.imgIndex > -1 Then Return mi.imgList.Images(mi.imgIndex)
             End If
             Return mi.SideBarImage
         End Function
