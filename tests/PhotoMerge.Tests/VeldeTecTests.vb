@@ -45,6 +45,16 @@ Public Class VeldeTecTests
         Assert.Equal(Color.Red.ToArgb, Kresli(item, DrawItemState.None).GetPixel(11, 11).ToArgb)
     End Sub
 
+    ' A disabled item on a menu bar gets the bar colour behind it, not what was there before.
+    <Fact>
+    Public Sub DisabledMenuBarItem_IsPaintedWithTheBarColour()
+        Dim skinner As New MiriMexSkinner(New System.ComponentModel.Container)
+        Dim item As New MenuItem("File")
+        Dim bar As New MainMenu(New MenuItem() {item})
+        skinner.SetBarColor(item, Color.LightSeaGreen)
+        Assert.Equal(Color.LightSeaGreen.ToArgb, Kresli(item, DrawItemState.Disabled).GetPixel(150, 2).ToArgb)
+    End Sub
+
     Private Shared Function IkonaPolozka(ByVal skinner As MiriMexSkinner) As MenuItem
         Dim item As New MenuItem("Rotate")
         Dim menu As New ContextMenu(New MenuItem() {item})

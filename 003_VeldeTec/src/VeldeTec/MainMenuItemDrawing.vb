@@ -16,9 +16,13 @@ Public Class MainMenuItemDrawing
         Dim mi As MiriMexSkinner.MenuInfo
         mi = MiriMexSkinner.GetMenuInfo(menu_item)
 
-        ' Disabled items return before anything is painted, not even the background, so whatever
-        ' was already on screen stays under them.
-        If CBool(e.State And DrawItemState.Disabled) Then Return
+        ' Disabled items get the plain background and grayed text, never the hover or selection
+        ' look.
+        If CBool(e.State And DrawItemState.Disabled) Then
+            MenuItemDrawing.ClearBackGround(e, menu_item)
+            DrawText(menu_item, e)
+            Return
+        End If
 
         ' HotLight is tested before Selected, so an item that is both hot and selected gets the
         ' hover look rather than the selection look.
@@ -78,6 +82,7 @@ Public Class MainMenuItemDrawing
                 rectString.Offset(-10.0!, 0)
             End If
         End If
+            b.Dispose()
             If CBool(e.State And DrawItemState.Selected) Then
                 b = New SolidBrush(mi.MenuFontColor)
                 font = mi.MenuFont
@@ -97,6 +102,7 @@ Public Class MainMenuItemDrawing
             End If
 
             If CBool(e.State And DrawItemState.Disabled) Then
+                b.Dispose()
                 b = New SolidBrush(SystemColors.GrayText)
                 font = mi.MenuFont
             End If
@@ -204,6 +210,7 @@ Public Class MainMenuItemDrawing
             e.Bounds.Y + 1, _
             e.Bounds.Width - 5, _
             e.Bounds.Height - 2)
+        myBrush.Dispose()
         Dim pen As Pen
 
         If mi.mnuStyle = Globals.MenuStyles.Custom Then pen = New Pen(mi.Border_Color)
@@ -222,6 +229,7 @@ Public Class MainMenuItemDrawing
             e.Bounds.Y + 1, _
             e.Bounds.Width - 4, _
             e.Bounds.Height - 2)
+        pen.Dispose()
 
 
     End Sub
@@ -353,6 +361,8 @@ Public Class MainMenuItemDrawing
                 e.Bounds.Height - 2)
 
         End If
+        brush.Dispose()
+        pen.Dispose()
     End Sub
 
     Private Shared Function GetShadowPens() As Pen()
