@@ -19,7 +19,7 @@ Public Class CustomMenuBarDrawing
         Public cyMax As Integer
         Public hbrBack As IntPtr
         Public dwContextHelpID As Integer
-        Public dwMenuData As Integer
+        Public dwMenuData As IntPtr
         Public Sub New(ByVal owner As Control)
             ' SetMenuInfo requires cbSize to match the structure size.
             cbSize = Marshal.SizeOf(GetType(MENUINFO))
@@ -59,11 +59,14 @@ Public Class CustomMenuBarDrawing
             End With
             lgbrush = New Drawing2D.LinearGradientBrush(New Rectangle(Point.Empty, brushbmp.Size), color, grcolor2, grmode)
             g.FillRectangle(lgbrush, rect)
-            BarBrush = CreatePatternBrush(brushbmp.GetHbitmap)
+            Dim hbmp As IntPtr = brushbmp.GetHbitmap
+            BarBrush = CreatePatternBrush(hbmp)
+            DeleteObject(hbmp)
             g.Dispose()
             brushbmp.Dispose()
             lgbrush.Dispose()
         End If
+        Return BarBrush
     End Function
 
     Public Shared Sub DeleteBrushObject()

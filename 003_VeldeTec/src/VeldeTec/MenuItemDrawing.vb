@@ -87,6 +87,7 @@ Public Class MenuItemDrawing
         ' also covers the picture area. From Bounds.X 0 and Width 200, the rectangle goes from X
         ' 23, width 177, to X -1, width 201.
         If MiriMexSkinner.WindowMenu(menu_item) Then
+            BackBrush.Dispose()
             BackBrush = New SolidBrush(minfo.m_BarColor)
             BackRect.X -= 24
             BackRect.Width += 24
@@ -155,6 +156,7 @@ Public Class MenuItemDrawing
             Font = minfo.MenuFont
 
             ' A disabled item keeps MenuFont from above and is drawn gray in every style.
+            MenuBrush.Dispose()
             If mi.Enabled Then
                 ' Check if item is selected
                 If (e.State And DrawItemState.Selected) Then
@@ -183,7 +185,10 @@ Public Class MenuItemDrawing
             ' The shortcut reuses the item's font and brush, so it greys out and highlights
             ' together with the text.
             DrawShortCutText(e, mi, Font, MenuBrush)
+            FormatFlag.Dispose()
         End If
+        MenuBrush.Dispose()
+        pnSepLine.Dispose()
     End Sub
 
     ' Draws the shortcut text
@@ -226,6 +231,7 @@ Public Class MenuItemDrawing
         AlignFormat.LineAlignment = StringAlignment.Center
 
         e.Graphics.DrawString(nkCode, fnt, txtBrsh, ClsShortCutRect, AlignFormat)
+        AlignFormat.Dispose()
 
     End Sub
 
@@ -288,6 +294,7 @@ Public Class MenuItemDrawing
         End If
 
         e.Graphics.FillRectangle(PicBrush, rectSelect)
+        PicBrush.Dispose()
     End Sub
 
     ' Draws the item picture
@@ -339,6 +346,7 @@ Public Class MenuItemDrawing
                 ControlPaint.DrawImageDisabled(e.Graphics, img, _
                     rectImg.X, rectImg.Y, SystemColors.GrayText)
             End If
+            img.Dispose()
             Return
         End If
 
@@ -371,6 +379,7 @@ Public Class MenuItemDrawing
                 rectShadow.Offset(1, 1)
                 e.Graphics.DrawImage(bitDisabled, rectShadow, _
                         0, 0, 16, 16, GraphicsUnit.Pixel)
+                bitDisabled.Dispose()
 
                 ' Draw original image normal position
                 rectImg.Offset(-1, -1)
@@ -432,6 +441,7 @@ Public Class MenuItemDrawing
             ' Not selected - draw the image as it is
             e.Graphics.DrawImage(img, rectImg.X, rectImg.Y, rectImg.Width, rectImg.Height)
         End If
+        img.Dispose()
     End Sub
 
     ' Draws selection rectangle around menu item
@@ -495,6 +505,8 @@ Public Class MenuItemDrawing
 
             e.Graphics.FillRectangle(SelectBrush, SelectRect)
             e.Graphics.DrawRectangle(SelectPen, SelectRect)
+            SelectBrush.Dispose()
+            SelectPen.Dispose()
 
         End If
     End Sub
@@ -587,6 +599,7 @@ Public Class MenuItemDrawing
                 ControlPaint.DrawImageDisabled(e.Graphics, chkInfoImage, _
                   ichkrect.X, ichkrect.Y, SystemColors.GrayText)
             End If
+            bmp.Dispose()
 
         End If
 
