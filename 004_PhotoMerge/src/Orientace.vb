@@ -75,6 +75,7 @@ Public Class Orientace
     Private Sub NacteniNahledu()
         'Nacte nahledy do listveiw
         start = False
+        running = True
         ToolBarButton1.Enabled = True
         Cursor.Current = Cursors.WaitCursor
         ListView1.Items.Clear()
@@ -101,10 +102,15 @@ Public Class Orientace
                 obrdata.ReadAllMetadata()
                 DataObr.Popis = Metadata_lite.GetStringValue(CType(obrdata.Metadata.Item("Photo.UserComment"), EXIFeditor.Metadata_lite.MD_row))
                 DataObr.Nahled = Metadata_lite.GetThumnailImage(nazev, False, 300, 200)
+                Using obr As Image = Image.FromFile(nazev)
+                    j = obr.Width : h = obr.Height
+                End Using
                 info = New FileInfo(nazev)
             Catch ex As Exception
                 MsgBox(Msg.Item(8) & " " & nazev & vbCrLf & Msg.Item(5) & " " & ex.Message, MsgBoxStyle.Exclamation, nazev)
+                Continue For
             End Try
+            If DataObr.Nahled Is Nothing Then DataObr.Nahled = New Bitmap(sirka, vyska)
             ' The thumbnail goes in before its item, so that image i and item i stay in step.
             ' Rotuj relies on this when it replaces ImageList1.Images(i).
             ImageList1.Images.Add(VlozeniNahledu(DataObr.Nahled)) 'Přidání náhledu do kolekce

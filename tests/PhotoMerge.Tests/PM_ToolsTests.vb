@@ -65,6 +65,33 @@ Public Class PM_ToolsTests
         End Using
     End Sub
 
+    ' zlynahled.jpg is noexif.jpg with an EXIF block whose embedded thumbnail (IFD1) is damaged.
+    <Fact>
+    Public Sub Orientace_ReloadAfterStop_ListsAll_WithPixelSizes_AndADamagedThumbnailLeftBlank()
+        Dim slozka As String = SlozkaFotek("halves.jpg", "noexif.jpg")
+        Dim app1 As Byte() = {&HFF, &HE1, 0, 68, 69, 120, 105, 102, 0, 0, 77, 77, 0, 42, 0, 0, 0, 8,
+            0, 1, 1, 18, 0, 3, 0, 0, 0, 1, 0, 1, 0, 0, 0, 0, 0, 26,
+            0, 2, 2, 1, 0, 4, 0, 0, 0, 1, 0, 0, 0, 56, 2, 2, 0, 4, 0, 0, 0, 1, 0, 0, 0, 4, 0, 0, 0, 0, &HFF, &HD8, 0, 0}
+        Dim foto As Byte() = File.ReadAllBytes(Data("noexif.jpg"))
+        File.WriteAllBytes(Path.Combine(slozka, "zlynahled.jpg"), foto.Take(2).Concat(app1).Concat(foto.Skip(2)).ToArray)
+        Using o As New Orientace
+            o.Tag = slozka
+            Volej(o, "NacteniNahledu")
+            Dim zastavit As ToolBarButton = o.ToolBar1.Buttons.Cast(Of ToolBarButton).First(Function(b) CStr(b.Tag) = "stop")
+            Volej(o, "ToolBar1_ButtonClick", o.ToolBar1, New ToolBarButtonClickEventArgs(zastavit))
+            Volej(o, "NacteniNahledu")
+            Assert.Equal(3, o.ListView1.Items.Count)
+
+            Dim zly As ListViewItem = o.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text.EndsWith("zlynahled.jpg"))
+            Assert.Equal(Color.White.ToArgb, CType(o.ImageList1.Images(zly.Index), Bitmap).GetPixel(48, 48).ToArgb)
+            o.Show()
+            Dim pulky As ListViewItem = o.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text.EndsWith("halves.jpg"))
+            Dim stred As Point = New Point(pulky.Bounds.X + pulky.Bounds.Width \ 2, pulky.Bounds.Y + pulky.Bounds.Height \ 2)
+            Volej(o, "ListView1_MouseMove", o.ListView1, New MouseEventArgs(MouseButtons.None, 0, stred.X, stred.Y, 0))
+            Assert.Contains(" 64x48 ", o.ToolTip1.GetToolTip(o.ListView1))
+        End Using
+    End Sub
+
     Private Shared Function Exportuj(ByVal slozka As String, ByVal typ As String, Optional ByVal galerie As Boolean = False) As String
         funkce.MsgRead("en")
         Using dlg As New ExportOptions
