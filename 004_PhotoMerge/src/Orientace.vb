@@ -203,6 +203,7 @@ Public Class Orientace
 
         g.DrawImage(bmp, xs, ys, w, h)
         g.DrawRectangle(p, r)
+        g.Dispose() : br.Dispose() : p.Dispose()
         Return bmp2
     End Function
 
@@ -254,7 +255,7 @@ Public Class Orientace
         For Each lvi_ As ListViewItem In Me.ListView1.CheckedItems
             ' The item's position is also its thumbnail index in ImageList1.
             i = Me.ListView1.Items.IndexOf(lvi_)
-            img = Image.FromFile(CType(lvi_.SubItems(1).Text, String))
+            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(CType(lvi_.SubItems(1).Text, String))))
             Try
                 ' GetPropertyItem throws when the photo has no orientation tag (274); such photos
                 ' are rotated without it.
@@ -274,8 +275,9 @@ Public Class Orientace
             newdata.UpdateThumbnailImage(img)
             Try
                 img.Save(lvi_.SubItems(1).Text, info, encoderParams)
+                ImageList1.Images(CInt(i)) = VlozeniNahledu(img)
             Catch ex As Exception
-
+                MsgBox(Msg.Item(3) & lvi_.SubItems(1).Text & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Msg.Item(2))
             End Try
             j = img.Width
             k = img.Height
@@ -284,7 +286,7 @@ Public Class Orientace
             Else
                 pom = k / vyska
             End If
-            ImageList1.Images(CInt(i)) = VlozeniNahledu(img)
+            img.Dispose()
             lvi_.Checked = False
             ProgressBar1.Value = picts : picts += 1
         Next
@@ -436,6 +438,7 @@ Public Class Orientace
             File.Delete(filename) : File.Move(filetemp, filename)
         Catch ex As Exception
             MsgBox(Msg.Item(3) & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Msg.Item(2))
+            bmp.Dispose() : Exit Sub
         End Try
         ' Gray text on white marks captions written in this session; freshly loaded items are
         ' BlanchedAlmond.
