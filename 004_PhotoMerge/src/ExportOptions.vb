@@ -213,6 +213,7 @@ Public Class ExportOptions
         sqlhead = "[FileName], [" & Join(ExifTagNazvy(arraydata).ToArray, "], [") & "]"
 
         Try
+            If typ <> "XLS" AndAlso SR Is Nothing Then Exit Try
             For Each soubor In Directory.GetFiles(Me.Tag, "*.jp*g")
                 pb.Value += 1
 
@@ -271,6 +272,7 @@ Public Class ExportOptions
                 savetext = ""
             Next
         Catch ex2 As Exception
+            If im IsNot Nothing Then im.Dispose()
             MsgBox(ex2.Message & vbCrLf & sqlstring, MsgBoxStyle.Exclamation)
             err = True
         End Try
@@ -280,8 +282,9 @@ Public Class ExportOptions
             Case "XLS"
                 cnDB.Close()
             Case "CSV"
-                SR.Close()
+                If SR IsNot Nothing Then SR.Close()
             Case "HTM"
+                If SR Is Nothing Then Exit Select
                 SR.WriteLine("</tr>")
                 SR.WriteLine(HTMend)
                 SR.Close()
@@ -319,7 +322,8 @@ Public Class ExportOptions
             Dim det As Integer
 
             ' Only the first JPEG is read, so tags found only in other pictures are not exported.
-            ' The folder must hold at least one JPEG or the index throws.
+            ' A folder without JPEGs gives no tags.
+            If Directory.GetFiles(Me.Tag, "*.jp*g").Length = 0 Then Return svh
             soubor = Directory.GetFiles(Me.Tag, "*.jp*g")(0) 'pro maximalni rychlost - postaci jeden soubor
             im = Image.FromFile(soubor)
             EXIFdlg = New EXIFmoznosti
@@ -571,10 +575,10 @@ Public Class ExportOptions
             If IO.File.Exists(nf) Then IO.File.Delete(nf)
             ' The thumbnail is stretched to exactly Nahled_sirka by Nahled_vyska, ignoring the
             ' photo's aspect ratio. Errors are shown and the export carries on.
-            Dim tn As New Bitmap(HTMo.Nahled_sirka, HTMo.Nahled_vyska)
-            Dim g As Graphics = Graphics.FromImage(tn)
-            g.DrawImage(im, 0, 0, HTMo.Nahled_sirka, HTMo.Nahled_vyska)
-            tn.Save(nf, ImageFormat.Jpeg)
+            Using tn As New Bitmap(HTMo.Nahled_sirka, HTMo.Nahled_vyska), g As Graphics = Graphics.FromImage(tn)
+                g.DrawImage(im, 0, 0, HTMo.Nahled_sirka, HTMo.Nahled_vyska)
+                tn.Save(nf, ImageFormat.Jpeg)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try

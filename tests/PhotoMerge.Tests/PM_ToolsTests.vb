@@ -120,6 +120,19 @@ Public Class PM_ToolsTests
     End Sub
 
     <Fact>
+    Public Sub ExportOptions_AllTagsOfAFolderWithoutPhotos_WritesTheHeaderOnly()
+        funkce.MsgRead("en")
+        Dim slozka As String = SlozkaFotek()
+        Using dlg As New ExportOptions
+            dlg.Tag = slozka
+            Volej(dlg, "ExportOptions_Load", Nothing, EventArgs.Empty)
+            dlg.RadioButton7.Checked = True
+            Volej(dlg, "Export", "CSV")
+        End Using
+        Assert.Equal(4, File.ReadAllLines(Path.Combine(slozka, "export.csv")).Length)
+    End Sub
+
+    <Fact>
     Public Sub ExifMoznosti_DefaultTagsAreSelected_AndCustomNamesAreSavedAndReadBack()
         Dim puvodni As String = S.Default.CustomEXIFNames
         Try
