@@ -236,7 +236,9 @@ Public Class Plov_ram_settings
         End Select
 
         ' The 50 x 50 size must match the literal 50s used for the border and the text box.
+        Dim stary As Image = sb.Image
         sb.Image = SkutecnyNahled(New Bitmap(50, 50), New Rectangle(0, 0, 50, 50))
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
 
     Private Function SkutecnyNahled(ByRef bm As Bitmap, ByVal r As Rectangle) As Bitmap
@@ -244,6 +246,7 @@ Public Class Plov_ram_settings
 
         Dim br As Brush = New Drawing.SolidBrush(Color.Transparent)
         gr.FillRectangle(br, r)
+        br.Dispose()
 
         Select Case Styl
 
@@ -252,6 +255,7 @@ Public Class Plov_ram_settings
             Case PlovouciRamStyl.JednaBarva
                 br = New Drawing.SolidBrush(PictureBox1.BackColor)
                 gr.FillRectangle(br, r)
+                br.Dispose()
 
             Case PlovouciRamStyl.Prechod
                 Dim direct As Drawing2D.LinearGradientMode
@@ -268,6 +272,7 @@ Public Class Plov_ram_settings
                 End Select
                 br = New Drawing.Drawing2D.LinearGradientBrush(r, PictureBox1.BackColor, PictureBox2.BackColor, direct)
                 gr.FillRectangle(br, r)
+                br.Dispose()
 
 
         End Select
@@ -282,11 +287,13 @@ Public Class Plov_ram_settings
             ' and the maximum of 20 gives (10, 10, 30, 30).
             r = New Rectangle(sirka \ 2, sirka \ 2, 50 - sirka, 50 - sirka)
             gr.DrawRectangle(pen, r)
+            pen.Dispose()
 
         End If
 
 
         PruhlednyText(gr)
+        gr.Dispose()
 
         Return bm
 
@@ -318,7 +325,7 @@ Public Class Plov_ram_settings
             End With
         End If
         ' The size is forced to 14 pt so the caller's label size never changes the preview.
-        VzorekLbl.Font = New Font(VzorekLbl.Font.FontFamily, 14.0!, FontStyle.Regular, GraphicsUnit.Point)
+        Dim pismo As New Font(VzorekLbl.Font.FontFamily, 14.0!, FontStyle.Regular, GraphicsUnit.Point)
 
 
         If CheckBox1.Checked Then
@@ -331,7 +338,10 @@ Public Class Plov_ram_settings
         End If
 
         br = New Drawing.SolidBrush(Drawing.Color.FromArgb(Alpha, VzorekLbl.ForeColor))
-        gr.DrawString("Test", VzorekLbl.Font, br, New Drawing.RectangleF(0.0!, 0.0!, 50.0!, 50.0!))
+        gr.DrawString("Test", pismo, br, New Drawing.RectangleF(0.0!, 0.0!, 50.0!, 50.0!))
+        pismo.Dispose()
+        br.Dispose()
+        ima.Dispose()
 
     End Sub
 

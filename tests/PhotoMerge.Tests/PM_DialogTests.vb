@@ -29,12 +29,17 @@ Public Class PM_DialogTests
             .PlovRam_pruhlednostON = True : .PlovRam_pruhlednost = 40 : .PlovRam_median = False
             .PlovRam_pruhledne_pozadiON = True : .PlovRam_pruhledne_pozadi = 30
         End With
+        Dim vzorek As New Label With {.Font = New Font("Arial", 30.0!, FontStyle.Bold)}
         Using dlg As New Plov_ram_settings
+            dlg.Vzorek = vzorek
             Plov_Ram.NastaveniDoDialogu(dlg)
             S.Default.PlovRam_ramecekON = False
             S.Default.PlovRam_pruhlednost = 0
             Plov_Ram.NastaveniZDialogu(dlg)
         End Using
+        ' The preview draws with its own 14 pt font and leaves the caller's label as it was.
+        Assert.Equal(30.0!, vzorek.Font.Size)
+        Assert.True(vzorek.Font.Bold)
         With S.Default
             Assert.Equal(2, .PlovRam_styl)
             Assert.True(.PlovRam_ramecekON)
