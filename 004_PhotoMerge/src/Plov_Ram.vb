@@ -210,11 +210,7 @@ Public Class Plov_Ram
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim dlg As New Plov_ram_settings
-        ' Plov_ram_settings changes the font of the label it gets, so it gets a copy of Vzorek.
-        Dim kopie As New Label
-        kopie.Font = VzorekLbl.Font
-        kopie.ForeColor = VzorekLbl.ForeColor
-        dlg.Vzorek = kopie
+        dlg.Vzorek = VzorekLbl
         NastaveniDoDialogu(dlg)
         If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then NastaveniZDialogu(dlg)
         dlg.Dispose()
