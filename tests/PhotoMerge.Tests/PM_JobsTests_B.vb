@@ -156,6 +156,11 @@ Public Class PM_JobsTests_B
                 Using b As Bitmap = CType(Volej(f, "GetRenderedBitmap", r), Bitmap)
                     Assert.Equal(100, b.Width)
                 End Using
+                f.ComboBox1.SelectedIndex = funkce.Profily.BileOkrajeVpravo
+                f.TextBox4.Text = "66"
+                Using b As Bitmap = CType(Volej(f, "GetRenderedBitmap", r), Bitmap)
+                    Assert.Equal(72, b.Width)
+                End Using
             End Using
         Finally
             Obnov(z)
