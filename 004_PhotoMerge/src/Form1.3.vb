@@ -46,6 +46,7 @@ Partial Public Class Form1
         End If
         running = True
         [break] = False
+        chyby = False
         ListBox1.Items.Clear()
 
 
@@ -110,7 +111,7 @@ Partial Public Class Form1
         Dim myEncoderParameters As EncoderParameters = New EncoderParameters(2)
 
         filename = ValidujNazev(TextBox2.Text & "\" & dbfr.filename)
-        status2.Text = Msg(68) & progress.Value + 1 & "/" & progress.Maximum
+        status2.Text = Msg(68) & progress.Value & "/" & progress.Maximum
 
         Try
             If Application.MessageLoop Then Application.DoEvents()
@@ -129,14 +130,15 @@ Partial Public Class Form1
                 bmp.Save(PreviewPhotoFile, jgpEncoder, myEncoderParameters)
                 ' The thumbnail must be taken before bmp is disposed just below.
                 bmp_resized = bmp.GetThumbnailImage(picDest.Width, picDest.Height, Nothing, Nothing)
+                If Not picDest.Image Is Nothing Then picDest.Image.Dispose()
                 picDest.Image = bmp_resized
                 bmp.Dispose()
                 GC.Collect()
 
                 File.Copy(PreviewPhotoFile, filename, True)
+                ListBox1.Items.Add(Msg(7) & " " & dbfr.fullpath & " uložena jako: " & filename)
 
             End If
-            chyby = False
 
         Catch ex As Exception
             ' No ends the whole run, because running = False stops the caller's loop. Yes records
@@ -150,7 +152,6 @@ Partial Public Class Form1
                 ListBox1.Items.Add(Msg(8) & ": " & dbfr.fullpath)
             End If
         End Try
-        ListBox1.Items.Add(Msg(7) & " " & dbfr.fullpath & " uložena jako: " & filename)
 
 
         ' [break] is set only by the stop click, and the message tells how far the run got.
@@ -202,7 +203,7 @@ Partial Public Class Form1
         status1.Text = Msg(65)
 
 
-        If running = True Then status2.Text = Msg(68) & progress.Value & "/" & progress.Maximum + 1
+        If running = True Then status2.Text = Msg(68) & progress.Value & "/" & progress.Maximum
         Try
             If Application.MessageLoop Then Application.DoEvents()
         Catch ex As Exception
@@ -235,6 +236,7 @@ Partial Public Class Form1
 
                     bmp_foto = GetGoogleMap(dbfr)
                     If Not bmp_foto Is Nothing And RadioButton18.Checked = True And CheckBox27.Checked = True Then
+                        Dim mapa As Image = bmp_foto
                         If bmp_OrginalFoto.Width < bmp_OrginalFoto.Height Then
                             ' The map width is scaled to the photo width for portrait photos, and
                             ' to the photo height for landscape ones, because the map is turned
@@ -244,6 +246,7 @@ Partial Public Class Form1
                         Else
                             bmp_foto = ImageScaleByPercent(bmp_foto, Math.Truncate(100 * bmp_OrginalFoto.Height / bmp_foto.Width))
                         End If
+                        mapa.Dispose()
 
                     End If
                 End If
@@ -303,6 +306,7 @@ Partial Public Class Form1
                 End If
 
 
+                If Not bmp_foto Is Nothing Then bmp_foto.Dispose()
                 bmp_foto = Nothing
 
                 If CheckBox9.Checked Then 'oble marginy
@@ -354,6 +358,8 @@ Partial Public Class Form1
 
 
                 End If
+                gr.Dispose() : bgdrawbrush.Dispose() : textdrawbrush.Dispose()
+                If Not textdrawfont Is Nothing Then textdrawfont.Dispose()
             End If
 
 
@@ -363,6 +369,9 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MsgBox("GetRenderedBitmap: " & ex.Message, MsgBoxStyle.Exclamation)
+            If Not gr Is Nothing Then gr.Dispose()
+            If Not bmp_OrginalFoto Is Nothing Then bmp_OrginalFoto.Dispose()
+            If Not bmp_fin Is Nothing Then bmp_fin.Dispose() : bmp_fin = Nothing
         End Try
 
         Cursor.Current = Cursors.Default
@@ -434,6 +443,7 @@ Partial Public Class Form1
             'barevný rámeček nakreslím abchom tím přeplovel černobílý plovoucí rámeček
             If Median = True Then
 
+                bm_tmp_ramecek.Dispose()
                 bm_tmp_ramecek = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
                 Median_RGB = New Traitimage.Bitmaps.Traitements.FormatImage24()
                 Traitimage.Bitmaps.Traitements.FormatImage24.Median(bm_tmp_ramecek, 4)
@@ -458,7 +468,9 @@ Partial Public Class Form1
                 ' two.
                 bm_barevny_pod_prohlednym_ramem = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
                 PruhlednyRam(gr, bm_tmp_ramecek, bm_barevny_pod_prohlednym_ramem, Ram, procentual_bez_vyplne)
+                bm_barevny_pod_prohlednym_ramem.Dispose()
             End If
+            bm_tmp_ramecek.Dispose()
         Else
             Dim brush = New SolidBrush(Me.vzorek.BackColor)
             ' With both boxes checked the brush becomes transparent, so the caption area keeps the
@@ -509,10 +521,10 @@ Partial Public Class Form1
     Private Function TotalSize(ByRef bm As Bitmap, ByVal ram As Size, ByVal vyska_prouzku As Single, ByVal bily_okraj As m_bo, ByRef bm_map As Image) As Size
         Dim width As Integer = bm.Width
         Dim height As Integer = bm.Height
-        ' The orientation test below includes the caption strip.
+        ' The orientation test below leaves the caption strip out, as BilyOkraj and the map drawing do.
         height = height + vyska_prouzku
 
-        If (width > height) Then
+        If (width > bm.Height) Then
             width = width + bily_okraj.Velikost.Width
 
             If Not bm_map Is Nothing And RadioButton18.Checked = True Then
