@@ -1203,7 +1203,7 @@ Partial Class Form1
         'Expando_geonames
         '
         resources.ApplyResources(Me.Expando_geonames, "Expando_geonames")
-        Me.Expando_geonames.Collapsed = My.MySettings.Default.Expando_files_collapsed
+        Me.Expando_geonames.Collapsed = My.MySettings.Default.Expando_geonames_collapsed
         Me.Expando_geonames.CustomHeaderSettings.NormalGradientEndColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.Expando_geonames.CustomHeaderSettings.NormalGradientStartColor = System.Drawing.Color.FromArgb(CType(CType(78, Byte), Integer), CType(CType(134, Byte), Integer), CType(CType(232, Byte), Integer))
         Me.Expando_geonames.CustomHeaderSettings.NormalTitleColor = System.Drawing.Color.White
@@ -1212,7 +1212,7 @@ Partial Class Form1
         Me.Expando_geonames.CustomSettings.NormalBackColor = System.Drawing.Color.FromArgb(CType(CType(228, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.Expando_geonames.CustomSettings.NormalBorder = New XPExplorerBar.Border(1, 0, 1, 1)
         Me.Expando_geonames.CustomSettings.NormalBorderColor = System.Drawing.Color.FromArgb(CType(CType(174, Byte), Integer), CType(CType(188, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.Expando_geonames.DataBindings.Add(New System.Windows.Forms.Binding("Collapsed", My.MySettings.Default, "Expando_files_collapsed", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.Expando_geonames.DataBindings.Add(New System.Windows.Forms.Binding("Collapsed", My.MySettings.Default, "Expando_geonames_collapsed", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.Expando_geonames.ExpandedHeight = 250
         Me.Expando_geonames.Items.AddRange(New System.Windows.Forms.Control() {Me.Label34, Me.CheckBox28, Me.CheckBox29, Me.CheckBox30, Me.TextBox3, Me.CheckBox31, Me.CheckBox32, Me.CheckBox33})
         Me.Expando_geonames.Name = "Expando_geonames"
@@ -1547,7 +1547,7 @@ Partial Class Form1
         'Expando_maps
         '
         resources.ApplyResources(Me.Expando_maps, "Expando_maps")
-        Me.Expando_maps.Collapsed = My.MySettings.Default.Expando_obecne_collapsed
+        Me.Expando_maps.Collapsed = My.MySettings.Default.Expando_maps_collapsed
         Me.Expando_maps.CustomHeaderSettings.NormalGradientEndColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.Expando_maps.CustomHeaderSettings.NormalGradientStartColor = System.Drawing.Color.FromArgb(CType(CType(78, Byte), Integer), CType(CType(134, Byte), Integer), CType(CType(232, Byte), Integer))
         Me.Expando_maps.CustomHeaderSettings.NormalTitleColor = System.Drawing.Color.White
@@ -1556,7 +1556,7 @@ Partial Class Form1
         Me.Expando_maps.CustomSettings.NormalBackColor = System.Drawing.Color.FromArgb(CType(CType(228, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.Expando_maps.CustomSettings.NormalBorder = New XPExplorerBar.Border(1, 0, 1, 1)
         Me.Expando_maps.CustomSettings.NormalBorderColor = System.Drawing.Color.FromArgb(CType(CType(174, Byte), Integer), CType(CType(188, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.Expando_maps.DataBindings.Add(New System.Windows.Forms.Binding("Collapsed", My.MySettings.Default, "Expando_obecne_collapsed", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.Expando_maps.DataBindings.Add(New System.Windows.Forms.Binding("Collapsed", My.MySettings.Default, "Expando_maps_collapsed", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.Expando_maps.ExpandedHeight = 500
         Me.Expando_maps.Items.AddRange(New System.Windows.Forms.Control() {Me.Label37, Me.display_map_chb, Me.GroupBox3})
         Me.Expando_maps.Name = "Expando_maps"

@@ -382,12 +382,32 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property Expando_geonames_collapsed() As Boolean
+            Get
+                Return CType(Me("Expando_geonames_collapsed"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Expando_geonames_collapsed") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
         Public Property Expando_jpeg_collapsed() As Boolean
             Get
                 Return CType(Me("Expando_jpeg_collapsed"), Boolean)
             End Get
             Set(ByVal value As Boolean)
                 Me("Expando_jpeg_collapsed") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property Expando_maps_collapsed() As Boolean
+            Get
+                Return CType(Me("Expando_maps_collapsed"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Expando_maps_collapsed") = value
             End Set
         End Property
 
