@@ -19,7 +19,10 @@ Public Class PM_JobsTests_C
                 Assert.False(f.Visible)
                 Assert.True(f.NotifyIcon1.Visible)
 
-                File.Copy(Data("exif_mm.jpg"), Path.Combine(vstup, "nova.jpg"))
+                ' Moved in whole, so the watcher never sees a half-copied photo.
+                Dim kopie As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".jpg")
+                File.Copy(Data("exif_mm.jpg"), kopie)
+                File.Move(kopie, Path.Combine(vstup, "nova.jpg"))
                 Dim hotovo As String = Path.Combine(vystup, "nova.jpg")
                 Dim konec As Date = Now.AddSeconds(30)
                 Do Until File.Exists(hotovo) OrElse Now > konec
