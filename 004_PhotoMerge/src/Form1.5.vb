@@ -119,11 +119,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
-        ' Values above 100 are reverted by Undo.
-        If TextBox6.Text > 100 Then TextBox6.Undo()
-        ' The values are compared first so an unchanged value is not assigned back to the
-        ' TrackBar.
-        If TrackBar1.Value <> TextBox6.Text Then TrackBar1.Value = TextBox6.Text
+        ' Allowed range is 1 to 100. Other input, an empty box included, is undone and flagged.
+        If Not IsNumeric(TextBox6.Text) OrElse (TextBox6.Text > 100 Or TextBox6.Text < 1) Then
+            TextBox6.Undo()
+            err.SetError(TextBox6, "Nesprávná hodnota!")
+        Else
+            ' The values are compared first so an unchanged value is not assigned back to the
+            ' TrackBar.
+            If TrackBar1.Value <> TextBox6.Text Then TrackBar1.Value = TextBox6.Text
+            err.SetError(TextBox6, "")
+        End If
     End Sub
 
     Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar2.Scroll
@@ -131,9 +136,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
-        ' Allowed range is 1 to 100. Out-of-range input is undone and flagged, and valid input
-        ' clears the flag.
-        If TextBox5.Text > 100 Or TextBox5.Text < 1 Then
+        ' Allowed range is 1 to 100. Out-of-range or non-numeric input, an empty box included, is
+        ' undone and flagged, and valid input clears the flag.
+        If Not IsNumeric(TextBox5.Text) OrElse (TextBox5.Text > 100 Or TextBox5.Text < 1) Then
             TextBox5.Undo()
             err.SetError(TextBox5, "Nesprávná hodnota!")
         Else

@@ -75,6 +75,25 @@ Public Class PM_Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub QualityBoxes_UndoAndFlagAnEmptyOrOutOfRangeValue_AndMoveTheirTrackBarsOtherwise()
+        Using f As Form1 = OtevriForm1()
+            For Each dvojice As Tuple(Of TextBox, TrackBar) In {Tuple.Create(f.TextBox5, f.TrackBar2), Tuple.Create(f.TextBox6, f.TrackBar1)}
+                Dim box As TextBox = dvojice.Item1, bar As TrackBar = dvojice.Item2
+                box.Text = "40"
+                Assert.Equal(40, bar.Value)
+                Assert.Equal("", f.err.GetError(box))
+                For Each spatne As String In {"", "0", "x"}
+                    box.SelectAll()
+                    box.SelectedText = spatne
+                    Assert.Equal("40", box.Text)
+                    Assert.Equal(40, bar.Value)
+                    Assert.NotEqual("", f.err.GetError(box))
+                Next
+            Next
+        End Using
+    End Sub
+
     ' padded.jpg is exif_ii.jpg with the camera model "  EOS  R6 ".
     <Fact>
     Public Sub TextLoad_TakesNeedlessSpacesOutOfExifValues_OnlyWithRemoveSpacesTicked()
