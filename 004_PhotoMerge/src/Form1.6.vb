@@ -503,8 +503,8 @@ Partial Public Class Form1
 GetFoto:
             '   kontrola existence souboru
             GetPreviewPhotoSource()
-            ' GetPreviewPhotoSource swallows its errors, so this check is what stops the preview
-            ' when no preview file exists.
+            ' GetPreviewPhotoSource deletes the preview file when it fails, so this check is what
+            ' stops the preview then.
             If File.Exists(PreviewPhotoFile) = False Then Exit Sub
 
             ' The caption comes from the name stored in PreviewPhotoFileOriginalFilename, which is
@@ -561,7 +561,8 @@ GetFoto:
                 My.Resources.profily_img.default_profil.Save(PreviewPhotoFile, cod, ep)
             End If
         Catch ex As Exception
-
+            File.Delete(PreviewPhotoFile)
+            status1.Text = ex.Message
         End Try
     End Sub
     Private Function GetPreviewPhotoFilename() As String
@@ -577,8 +578,8 @@ GetFoto:
     End Function
     Private Sub use_my_photo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles use_my_photo.CheckedChanged
         If use_my_photo.Checked = True Then
-            status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
             PreviewPhotoSelectedIndex = 0
+            status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
         Else
             status1.Text = ""
             PreviewPhotoSelectedIndex = -1

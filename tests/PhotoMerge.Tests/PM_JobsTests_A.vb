@@ -102,6 +102,12 @@ Public Class PM_JobsTests_A
             Next
             Assert.Equal(New String() {"SECOND.JPG", "exif_mm.jpg"}, videne.Distinct.OrderBy(Function(s) s, StringComparer.Ordinal).ToArray)
             Assert.Equal(videne(0), videne(2))
+            ' Without the shown photo, the next refresh draws no other photo of the folder.
+            File.Copy(Data("noexif.jpg"), Path.Combine(slozka, "other.jpeg"))
+            File.Delete(Path.Combine(slozka, videne(2)))
+            f.picDest.Image = Nothing
+            Volej(f, "ToolStripButton4_Click", Nothing, EventArgs.Empty)
+            Assert.Null(f.picDest.Image)
         End Using
     End Sub
 
