@@ -501,7 +501,7 @@ Partial Public Class Form1
             RadioButton18.Checked = My.Settings.Maps_type.Equals(1)
             VelikostCtrl1.Value = My.Settings.Maps_size
             VelikostCtrl2.Value = My.Settings.Maps_zoom
-            ComboBox4.SelectedIndex = My.Settings.Maps_style
+            If My.Settings.Maps_style < ComboBox4.Items.Count Then ComboBox4.SelectedIndex = My.Settings.Maps_style
             CheckBox27.Checked = My.Settings.Maps_auto_adjust_size
 
         Catch ex As Exception
@@ -547,6 +547,7 @@ Partial Public Class Form1
             ' Each entry is split on "|": field 0 is the tag ID and field 2 is the checked state.
             For Each s In My.Settings.EXIFtags_default
                 tags = Split(s, "|")
+                If mdxml.Get_Metadata_DataByID(tags(0)).Length = 0 Then Continue For
                 my_meta = mdxml.Get_Metadata_DataByID(tags(0))(0)
                 Me.CheckedListBox1.Items.Add(New ListBoxItem_ext(GetCustomizedTagName(my_meta.ID, my_meta.TagName), CStr(tags(0))), CBool(tags(2)))
             Next
@@ -554,9 +555,9 @@ Partial Public Class Form1
             FormatDatumu = My.Settings.Texty_FormatDatumu
 
             nacitani = True
-            Me.ComboBox1.SelectedIndex = My.Settings.Paths_profil
+            If My.Settings.Paths_profil < Me.ComboBox1.Items.Count Then Me.ComboBox1.SelectedIndex = My.Settings.Paths_profil
             nacitani = False
-            Me.ComboBox2.SelectedIndex = My.Settings.Texty_EXIF_separator
+            If My.Settings.Texty_EXIF_separator < Me.ComboBox2.Items.Count Then Me.ComboBox2.SelectedIndex = My.Settings.Texty_EXIF_separator
 
             Dim ch As New ChildrenData
 

@@ -31,6 +31,25 @@ Public Class PM_Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Form1_Opens_WithAnUnknownStoredTagOrProfile_AndLoadsTheSettingsAfterThem()
+        Dim tagy As Collections.Specialized.StringCollection = S.Default.EXIFtags_default
+        Dim profil As Integer = S.Default.Paths_profil, oddelovac As Integer = S.Default.Texty_EXIF_separator
+        Try
+            S.Default.EXIFtags_default = New Collections.Specialized.StringCollection From {"99999|Unknown|True", "272|Model|True"}
+            S.Default.Paths_profil = 99
+            S.Default.Texty_EXIF_separator = 2
+            Using f As Form1 = OtevriForm1()
+                Assert.Equal(1, f.CheckedListBox1.Items.Count)
+                Assert.Equal(2, f.ComboBox2.SelectedIndex)
+            End Using
+        Finally
+            S.Default.EXIFtags_default = tagy
+            S.Default.Paths_profil = profil
+            S.Default.Texty_EXIF_separator = oddelovac
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MapPlacement_EnablesFitOnlyBesideThePhoto_AndSizeOnlyWhenNotFitted()
         Using f As Form1 = OtevriForm1()
             f.Expando_maps.Enabled = True
