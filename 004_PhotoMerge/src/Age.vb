@@ -79,7 +79,7 @@ Public Class Age
             Case Age.AgeFormat.DaysMonthsYears
                 s = String.Format("{0} D {1} M {2} Y", m_days, m_months, m_years)
             End Select
-            SetFormattedValues(language)
+            SetFormattedValues(language, If(Format = Age.AgeFormat.Days, m_TotalDays, m_days), If(Format = Age.AgeFormat.Months, m_TotalMonths, m_months))
             d = s
             ' Replace is case-sensitive and the unit words are lowercase, so later replacements
             ' never hit earlier words.
@@ -94,16 +94,16 @@ Public Class Age
         Return d
     End Function
 
-    Private Sub SetFormattedValues(ByVal lang As Language)
+    Private Sub SetFormattedValues(ByVal lang As Language, ByVal days As Integer, ByVal months As Integer)
         Try
             Select Case lang
                 Case Language.EN
-                    If m_days = 1 Then
+                    If days = 1 Then
                         Me.d = "day"
                     Else
                         Me.d = "days"
                     End If
-                    If m_months = 1 Then
+                    If months = 1 Then
                         Me.m = "month"
                     Else
                         Me.m = "months"
@@ -114,16 +114,16 @@ Public Class Age
                         Me.y = "years"
                     End If
                 Case Language.CS
-                    If m_days = 1 Then
+                    If days = 1 Then
                         Me.d = "den"
-                    ElseIf m_days > 1 And m_days < 5 Then
+                    ElseIf days > 1 And days < 5 Then
                         Me.d = "dny"
                     Else
                         Me.d = "dní"
                     End If
-                    If m_months = 1 Then
+                    If months = 1 Then
                         Me.m = "měsíc"
-                    ElseIf m_months > 1 And m_months < 5 Then
+                    ElseIf months > 1 And months < 5 Then
                         Me.m = "měsíce"
                     Else
                         Me.m = "měsíců"

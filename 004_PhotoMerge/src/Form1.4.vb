@@ -229,7 +229,9 @@ Partial Public Class Form1
             ramec.Offset(pnt)
             ' Stin_Pruhlednost is used as the alpha channel and must be 0–255, otherwise
             ' Color.FromArgb throws.
-            g.DrawString(popis, fnt, New SolidBrush(Color.FromArgb(TxtEfekty.Stin_Pruhlednost, TxtEfekty.Stin_Color)), ramec, frm)
+            Using stin As New SolidBrush(Color.FromArgb(TxtEfekty.Stin_Pruhlednost, TxtEfekty.Stin_Color))
+                g.DrawString(popis, fnt, stin, ramec, frm)
+            End Using
         End If
 
         If TxtEfekty.Okraj_Checked = True Then 'okraj 

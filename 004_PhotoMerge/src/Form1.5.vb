@@ -268,13 +268,12 @@ Partial Public Class Form1
                 PomStr = EXIFeditor.Metadata_lite.GetStringValue(mdrow).Trim()
                 If mdrow.Type = EXIFeditor.Metadata_lite.T_Date Then
                     Try
-                        ' EXIF dates come as "yyyy:M:d H:m:s". If parsing fails, Hodnota keeps its
-                        ' earlier value: the last parsed date in this loop, or the Date default.
+                        ' EXIF dates come as "yyyy:M:d H:m:s". If parsing fails, the value is
+                        ' printed as it was read.
                         Hodnota = Date.ParseExact(PomStr, "yyyy:M:d H:m:s", Nothing)
+                        PomStr = Hodnota.ToString(Me.FormatDatumu)
                     Catch
                     End Try
-
-                    PomStr = Hodnota.ToString(Me.FormatDatumu)
                 End If
                 If CheckBox19.Checked Then PomStr = System.Text.RegularExpressions.Regex.Replace(PomStr, " {2,}", " ")
             End If
@@ -365,8 +364,8 @@ Partial Public Class Form1
     Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
         RadioButton1.Enabled = CheckBox8.Checked
         RadioButton2.Enabled = CheckBox8.Checked
-        NumericUpDown1.Enabled = CheckBox8.Checked
-        NumericUpDown2.Enabled = CheckBox8.Checked
+        NumericUpDown1.Enabled = CheckBox8.Checked And RadioButton1.Checked
+        NumericUpDown2.Enabled = CheckBox8.Checked And Not RadioButton1.Checked
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -303,7 +303,7 @@ Partial Public Class Form1
             With frmSvisly
                 .Vzorek = vzorek
                 ' The saved placement changes only when the dialog returns OK.
-                If .ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                If .ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Try
                 My.Settings.Barvy_Graphics_left = .Pozice.X_proc
                 My.Settings.Barvy_Graphics_top = .Pozice.Y_proc
                 My.Settings.Barvy_Graphics_width = .Rozmery.sirka_proc
