@@ -31,6 +31,25 @@ Public Class PM_Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Form1_Opens_WithAnUnknownStoredTagOrProfile_AndLoadsTheSettingsAfterThem()
+        Dim tagy As Collections.Specialized.StringCollection = S.Default.EXIFtags_default
+        Dim profil As Integer = S.Default.Paths_profil, oddelovac As Integer = S.Default.Texty_EXIF_separator
+        Try
+            S.Default.EXIFtags_default = New Collections.Specialized.StringCollection From {"99999|Unknown|True", "272|Model|True"}
+            S.Default.Paths_profil = 99
+            S.Default.Texty_EXIF_separator = 2
+            Using f As Form1 = OtevriForm1()
+                Assert.Equal(1, f.CheckedListBox1.Items.Count)
+                Assert.Equal(2, f.ComboBox2.SelectedIndex)
+            End Using
+        Finally
+            S.Default.EXIFtags_default = tagy
+            S.Default.Paths_profil = profil
+            S.Default.Texty_EXIF_separator = oddelovac
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MapPlacement_EnablesFitOnlyBesideThePhoto_AndSizeOnlyWhenNotFitted()
         Using f As Form1 = OtevriForm1()
             f.Expando_maps.Enabled = True
@@ -72,6 +91,25 @@ Public Class PM_Form1Tests
             Assert.Equal("Trip, 1.5.2019, 1/125, 14/5, ", radek.text.Substring(0, 29))
             Assert.Contains(", exif_mm, 0kB, 2 years, [Prague, Czechia]", radek.text)
             funkce.Childrens.Clear()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QualityBoxes_UndoAndFlagAnEmptyOrOutOfRangeValue_AndMoveTheirTrackBarsOtherwise()
+        Using f As Form1 = OtevriForm1()
+            For Each dvojice As Tuple(Of TextBox, TrackBar) In {Tuple.Create(f.TextBox5, f.TrackBar2), Tuple.Create(f.TextBox6, f.TrackBar1)}
+                Dim box As TextBox = dvojice.Item1, bar As TrackBar = dvojice.Item2
+                box.Text = "40"
+                Assert.Equal(40, bar.Value)
+                Assert.Equal("", f.err.GetError(box))
+                For Each spatne As String In {"", "0", "x"}
+                    box.SelectAll()
+                    box.SelectedText = spatne
+                    Assert.Equal("40", box.Text)
+                    Assert.Equal(40, bar.Value)
+                    Assert.NotEqual("", f.err.GetError(box))
+                Next
+            Next
         End Using
     End Sub
 
