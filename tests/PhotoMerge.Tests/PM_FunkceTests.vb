@@ -51,6 +51,14 @@ Public Class PM_FunkceTests
         Assert.Equal(14.4, gps.GPSLongitude, 4)
         Assert.Equal("N", gps.GPSLatitudeRef)
         Assert.Equal("Hello caption", Metadata_lite.GetStringValue(CType(md.Metadata("Photo.UserComment"), Metadata_lite.MD_row)))
+        Assert.Equal(250, gps.GPSAltitude, 4)
+        Assert.Equal("TestCam", md.EXIFMake)
+        Assert.Equal("Test Model", md.EXIFModel)
+
+        Dim tif As New Metadata_lite(Data("tiny.tif"))
+        tif.ReadAllMetadata()
+        Assert.Equal(4D, tif.ImageWidth)
+        Assert.Equal(3D, tif.ImageHeight)
     End Sub
 
 End Class

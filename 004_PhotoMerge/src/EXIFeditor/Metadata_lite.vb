@@ -118,13 +118,13 @@ Public Class Metadata_lite
 
     Public ReadOnly Property ImageWidth() As Decimal
         Get
-            Return CType(MData.Item("Image.ImageWidth").ToString, Decimal)
+            Return CType(CType(MData.Item("Image.ImageWidth"), MD_row).Value, Decimal)
         End Get
     End Property
 
     Public ReadOnly Property ImageHeight() As Decimal
         Get
-            Return CType(MData.Item("Image.ImageHeight").ToString, Decimal)
+            Return CType(CType(MData.Item("Image.ImageHeight"), MD_row).Value, Decimal)
         End Get
     End Property
 
@@ -136,14 +136,14 @@ Public Class Metadata_lite
 
     Public ReadOnly Property EXIFMake() As String
         Get
-            Return MData.Item(EXIF_MakeName).ToString
+            Return CType(MData.Item(EXIF_MakeName), MD_row).Value.ToString
         End Get
 
     End Property
 
     Public ReadOnly Property EXIFModel() As String
         Get
-            Return MData.Item(EXIF_ModelName).ToString
+            Return CType(MData.Item(EXIF_ModelName), MD_row).Value.ToString
         End Get
 
     End Property
@@ -287,7 +287,11 @@ Public Class Metadata_lite
     Sub ReadAllMetadata()
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         OpenStream(myFilename)
-        If bmMetadata Is Nothing Then Exit Sub
+        If bmMetadata Is Nothing Then
+            If myStream IsNot Nothing Then myStream.Close()
+            Cursor.Current = System.Windows.Forms.Cursors.Default
+            Exit Sub
+        End If
 
         ' Each reader adds entries keyed by TagName, and a duplicate key makes Add throw inside
         ' that reader's Try. When two catalogue classes share a TagName, the class read first in
@@ -1263,7 +1267,7 @@ Public Class Metadata_lite
             GPSi.GPSLongitude = GetGPSDouble(value_md.Value)
 
             value_md = MD.Item(EXIF_GPSAltitude)
-            GPSi.GPSAltitude = GetGPSDouble(value_md.Value)
+            GPSi.GPSAltitude = GetRationalDouble(value_md.Value)
 
             value_md = MD.Item(EXIF_GPSAltitudeRef)
             GPSi.GPSAltitudeRef = CStr(value_md.Value)
@@ -1549,6 +1553,8 @@ Public Class Metadata_lite
                 newGraphics = Graphics.FromImage(bmNew)
                 newGraphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
                 newGraphics.DrawImage(GraphBitmap, 0, 0, RequestedWidth2 - 1, RequestedHeight2 - 1)
+                newGraphics.Dispose()
+                GraphBitmap.Dispose()
 
                 GraphBitmap = bmNew
                 Return GraphBitmap
@@ -1564,6 +1570,8 @@ Public Class Metadata_lite
 
         Catch ex As Exception
 
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
 
         Return GraphBitmap
