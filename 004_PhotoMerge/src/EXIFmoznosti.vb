@@ -45,7 +45,7 @@ Public Class EXIFmoznosti
             md.ReadAllMetadata()
             metadata = md.Metadata
 
-            ' dt is not cleared here, so opening another image appends its tags.
+            dt.Clear()
             For Each fromHashData As EXIFeditor.Metadata_lite.MD_row In CType(metadata.Values, IEnumerable)
                 Nd = dt.NewRow
                 With Nd
@@ -113,8 +113,13 @@ Public Class EXIFmoznosti
         Dim exifTags As New ArrayList
         dgv.EndEdit()
 
-        If dt.Rows.Count > 0 Then My.Settings.CustomEXIFNames = ""
-        ' The setting is rebuilt from scratch, one "ID;Name|" per named tag, e.g. "306;Shot|".
+        Dim ulozene() As String = My.Settings.CustomEXIFNames.Split("|"c)
+        My.Settings.CustomEXIFNames = ""
+        ' Saved names of tags that are not in dt are kept; then one "ID;Name|" per named tag of dt
+        ' is added, e.g. "306;Shot|".
+        For Each zaznam As String In ulozene
+            If zaznam <> "" AndAlso dt.Select("ExifID = " & zaznam.Split(";"c)(0)).Length = 0 Then My.Settings.CustomEXIFNames &= zaznam & "|"
+        Next
         For Each Zvoleny_Exif_Zaznam As dbfoto.exifdataRow In dt.Select("ExifCustomName <> ''")
             My.Settings.CustomEXIFNames &= String.Format("{0};{1}|", Zvoleny_Exif_Zaznam.ExifID, Zvoleny_Exif_Zaznam.ExifCustomName)
         Next

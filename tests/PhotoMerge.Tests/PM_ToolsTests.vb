@@ -123,7 +123,7 @@ Public Class PM_ToolsTests
     Public Sub ExifMoznosti_DefaultTagsAreSelected_AndCustomNamesAreSavedAndReadBack()
         Dim puvodni As String = S.Default.CustomEXIFNames
         Try
-            S.Default.CustomEXIFNames = ""
+            S.Default.CustomEXIFNames = "305;Program|"
             Using dlg As New EXIFmoznosti
                 Volej(dlg, "LoadEXIFdata", Data("exif_mm.jpg"))
                 dlg.CheckBox2.Checked = True
@@ -134,13 +134,16 @@ Public Class PM_ToolsTests
                 Volej(dlg, "GlassButton1_Click", Nothing, EventArgs.Empty)
                 Assert.Equal(DialogResult.OK, dlg.DialogResult)
             End Using
-            Assert.Equal("306;Shot|", S.Default.CustomEXIFNames)
+            Assert.Equal("305;Program|306;Shot|", S.Default.CustomEXIFNames)
 
             Using dlg As New EXIFmoznosti
                 Volej(dlg, "LoadEXIFdata", Data("exif_ii.jpg"))
                 Dim tabulka As dbfoto.exifdataDataTable = CType(Pole(dlg, "dt"), dbfoto.exifdataDataTable)
                 Assert.Equal("Shot", CType(tabulka.Select("ExifID = 306")(0), dbfoto.exifdataRow).ExifCustomName)
                 Assert.Equal("", CType(tabulka.Select("ExifID = 271")(0), dbfoto.exifdataRow).ExifCustomName)
+                Volej(dlg, "LoadEXIFdata", Data("halves.jpg"))
+                Assert.Single(tabulka.Select("ExifID = 271"))
+                Assert.Empty(tabulka.Select("ExifID = 306"))
             End Using
         Finally
             S.Default.CustomEXIFNames = puvodni
