@@ -140,9 +140,10 @@ Public Class EditEXIFNames
         nazev_souboru = soubor.Replace("??", jazyk)
         Dim ct As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         nazev_souboru = ct & "\" & nazev_souboru
+        Dim sr As StreamReader = Nothing
 
         Try
-            Dim sr As New StreamReader(nazev_souboru, System.Text.Encoding.Default)
+            sr = New StreamReader(nazev_souboru, System.Text.Encoding.Default)
             Do
                 red = sr.ReadLine
                 If Not red Is Nothing Then
@@ -207,6 +208,7 @@ Public Class EditEXIFNames
 
             dg.TableStyles.Add(ts1)
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             MsgBox(funkce.Msg.Item(73) & ", " & funkce.Msg.Item(8) & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, funkce.Msg.Item(73))
         End Try
         dg.DataSource = ds.Tables(0).DefaultView

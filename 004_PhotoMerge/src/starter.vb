@@ -3,6 +3,7 @@ Imports System.Globalization
 Imports System.Threading
 Public Class starter
     Private Sub FsButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FsButton1.Click
+        If FlatComboBox1.SelectedItem Is Nothing Then Exit Sub
         Dim fs As String = CStr(FlatComboBox1.SelectedItem)
         ' Resource lookup can use the neutral culture as picked.
         Thread.CurrentThread.CurrentUICulture = New CultureInfo(fs)
