@@ -3,7 +3,7 @@ Imports System.Threading
 Imports PhotoMerge
 Imports Xunit
 
-Public Class PM_ExifDialogsTests
+Public Class PM_StarterTests
 
     <Fact>
     Public Sub Starter_OkWithoutALanguageKeepsTheCulture()
