@@ -18,27 +18,27 @@ namespace Traitimage.Bitmaps.Traitements
             Bitmap bitmapMirror = CreateBitmapWithMirrorForN(bitmap, n);
             // Window size is always odd, e.g. n = 1 gives 9 values and n = 2 gives 25, so
             // quick_select returns a single exact median.
-            int tempoSize = (int)Math.Pow(n * 2 + 1, 2);
-            byte[] tabR = new byte[tempoSize];
-            byte[] tabG = new byte[tempoSize];
-            byte[] tabB = new byte[tempoSize];
+            int windowSize = (int)Math.Pow(n * 2 + 1, 2);
+            byte[] tabR = new byte[windowSize];
+            byte[] tabG = new byte[windowSize];
+            byte[] tabB = new byte[windowSize];
             int width = bitmapMirror.Width;
             int height = bitmapMirror.Height;
             int widthBitmap = bitmap.Width;
             int heightBitmap = bitmap.Height;
             BitmapData bmpDataBitmapOrigine = bitmap.LockBits(new Rectangle(0, 0, widthBitmap, heightBitmap), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb);
             BitmapData bmpData = bitmapMirror.LockBits(new Rectangle(0, 0, width, height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb);
-            byte* bitmapPtrPixeldebut = (byte*)(void*)bmpDataBitmapOrigine.Scan0;
+            byte* bitmapPtrPixelOrigine = (byte*)bmpDataBitmapOrigine.Scan0;
             // Starts at copy pixel (n, n), which lines up with pixel (0, 0) of the original.
-            byte* bitmapPtrPixel = (byte*)(void*)bmpData.Scan0 + bmpData.Stride * n + 3*n;
+            byte* bitmapPtrPixel = (byte*)bmpData.Scan0 + bmpData.Stride * n + 3*n;
             int indiceTableau = 0;
             int indicePixelBitmap = 0;
-            int heightStride = bmpData.Stride;
+            int stride = bmpData.Stride;
 
             // For 24-bit rows, the stride padding equals width % 4. For example, width 5 gives 15
             // bytes, padded to 16, and 5 % 4 = 1.
             int finRetirerDroit = width % 4;
-            int finRetirerDroitOrigine = (widthBitmap) % 4;
+            int finRetirerDroitOrigine = widthBitmap % 4;
 
             for (int i = n; i < height - n; i++)
             {
@@ -51,7 +51,7 @@ namespace Traitimage.Bitmaps.Traitements
                             // The slot order differs from the scan order, but the median does not
                             // depend on order.
                             indiceTableau = (y + n) * (2 * n + 1) + (x + n);
-                            indicePixelBitmap = x * 3 + y * heightStride;
+                            indicePixelBitmap = x * 3 + y * stride;
                             tabR[indiceTableau] = bitmapPtrPixel[indicePixelBitmap];
                             tabG[indiceTableau] = bitmapPtrPixel[indicePixelBitmap + 1];
                             tabB[indiceTableau] = bitmapPtrPixel[indicePixelBitmap + 2];
@@ -59,14 +59,14 @@ namespace Traitimage.Bitmaps.Traitements
                     }
                     // quick_select reorders the arrays in place. This is harmless because they are
                     // refilled for every pixel.
-                    bitmapPtrPixeldebut[0] = quick_select(tabR, tempoSize);
-                    bitmapPtrPixeldebut[1] = quick_select(tabG, tempoSize);
-                    bitmapPtrPixeldebut[2] = quick_select(tabB, tempoSize);
+                    bitmapPtrPixelOrigine[0] = quick_select(tabR, windowSize);
+                    bitmapPtrPixelOrigine[1] = quick_select(tabG, windowSize);
+                    bitmapPtrPixelOrigine[2] = quick_select(tabB, windowSize);
 
-                    bitmapPtrPixeldebut += 3;
+                    bitmapPtrPixelOrigine += 3;
                     bitmapPtrPixel += 3;
                 }
-                bitmapPtrPixeldebut += finRetirerDroitOrigine;
+                bitmapPtrPixelOrigine += finRetirerDroitOrigine;
                 // Over the row the pointer moved (width - 2n) * 3 bytes. Adding the padding and
                 // the 2n frame pixels totals exactly one stride, which lands on the next row's
                 // first inner pixel.
@@ -179,8 +179,8 @@ namespace Traitimage.Bitmaps.Traitements
             int widthCopie = bitmapCopie.Width;
             BitmapData bmpData = bitmapCopie.LockBits(new Rectangle(0, 0, widthCopie, heightCopie), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb);
 
-            byte* bitmapPtr = (byte*)(void*)bmpData.Scan0;
-            int heightStride = bmpData.Stride;
+            byte* bitmapPtr = (byte*)bmpData.Scan0;
+            int stride = bmpData.Stride;
             int indicePixelBitmap = 0;
             int indicePixelBitmapMirroire = 0;
 
@@ -190,15 +190,15 @@ namespace Traitimage.Bitmaps.Traitements
             {
                 for(int x=0; x<width; x++)
                 {
-                    indicePixelBitmap = (x + n) * 3 + (y - 1) * heightStride;
-                    indicePixelBitmapMirroire = (x + n) * 3 + (2 * n - y + 1) * heightStride;
+                    indicePixelBitmap = (x + n) * 3 + (y - 1) * stride;
+                    indicePixelBitmapMirroire = (x + n) * 3 + (2 * n - y + 1) * stride;
 
                     bitmapPtr[indicePixelBitmap] = bitmapPtr[indicePixelBitmapMirroire];
                     bitmapPtr[indicePixelBitmap + 1] = bitmapPtr[indicePixelBitmapMirroire + 1];
                     bitmapPtr[indicePixelBitmap + 2] = bitmapPtr[indicePixelBitmapMirroire + 2];
 
-                    indicePixelBitmap = (x + n) * 3 + (heightCopie - y) * heightStride;
-                    indicePixelBitmapMirroire = (x + n) * 3 + (heightCopie - (2 * n - y + 2)) * heightStride;
+                    indicePixelBitmap = (x + n) * 3 + (heightCopie - y) * stride;
+                    indicePixelBitmapMirroire = (x + n) * 3 + (heightCopie - (2 * n - y + 2)) * stride;
                     bitmapPtr[indicePixelBitmap] = bitmapPtr[indicePixelBitmapMirroire];
                     bitmapPtr[indicePixelBitmap + 1] = bitmapPtr[indicePixelBitmapMirroire + 1];
                     bitmapPtr[indicePixelBitmap + 2] = bitmapPtr[indicePixelBitmapMirroire + 2];
@@ -212,15 +212,15 @@ namespace Traitimage.Bitmaps.Traitements
             {
                 for (int y = 0; y < heightCopie; y++)
                 {
-                    indicePixelBitmap = (n - x) * 3 + y * heightStride;
-                    indicePixelBitmapMirroire = (n + x - 1) * 3 + y * heightStride;
+                    indicePixelBitmap = (n - x) * 3 + y * stride;
+                    indicePixelBitmapMirroire = (n + x - 1) * 3 + y * stride;
 
                     bitmapPtr[indicePixelBitmap] = bitmapPtr[indicePixelBitmapMirroire];
                     bitmapPtr[indicePixelBitmap + 1] = bitmapPtr[indicePixelBitmapMirroire + 1];
                     bitmapPtr[indicePixelBitmap + 2] = bitmapPtr[indicePixelBitmapMirroire + 2];
 
-                    indicePixelBitmap = (widthCopie - (n - x + 1)) * 3 + y * heightStride;
-                    indicePixelBitmapMirroire = (widthCopie - (n + x)) * 3 + y * heightStride;
+                    indicePixelBitmap = (widthCopie - (n - x + 1)) * 3 + y * stride;
+                    indicePixelBitmapMirroire = (widthCopie - (n + x)) * 3 + y * stride;
 
                     bitmapPtr[indicePixelBitmap] = bitmapPtr[indicePixelBitmapMirroire];
                     bitmapPtr[indicePixelBitmap + 1] = bitmapPtr[indicePixelBitmapMirroire + 1];
