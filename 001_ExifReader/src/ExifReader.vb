@@ -110,9 +110,9 @@ Public Class ExifReader
     Public Shared Function GetEXIFnames(ByVal lang As String) As Hashtable
         Dim nazvy As New Hashtable
         If lang = "" Then lang = CultureInfo.CurrentUICulture.TwoLetterISOLanguageName
-        Dim ct As String = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
-        Dim soubor As String = Path.Combine(ct, "EXIFnames_" & lang & ".csv")
-        If Not File.Exists(soubor) Then soubor = Path.Combine(ct, "EXIFnames_en.csv")
+        Dim slozka As String = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
+        Dim soubor As String = Path.Combine(slozka, "EXIFnames_" & lang & ".csv")
+        If Not File.Exists(soubor) Then soubor = Path.Combine(slozka, "EXIFnames_en.csv")
         If Not File.Exists(soubor) Then Return nazvy
         For Each red As String In File.ReadAllLines(soubor, Text.Encoding.Default)
             Dim col() As String = red.Split(";"c)
@@ -131,7 +131,7 @@ Public Class ExifReader
     ''' YCbCrPositioning and Orientation are small SHORTs, so bytes 00 nn give the file away.
     ''' </summary>
     Private Shared Function BigEndian(ByVal img As Image) As Boolean
-        For Each id As Integer In New Integer() {&H128, &H213, &H112}
+        For Each id As Integer In New Integer() {&H128, &H213, PropertyTagId.Orientation}
             If Array.IndexOf(img.PropertyIdList, id) > -1 Then
                 Dim b() As Byte = img.GetPropertyItem(id).Value
                 Return b.Length > 1 AndAlso b(0) = 0 AndAlso b(1) <> 0
