@@ -1315,7 +1315,7 @@ Public Class Metadata_lite
     End Function
 
     ' Clona
-    Public Shared Function GetEXIFShutter(ByRef MD As Hashtable) As String
+    Public Shared Function GetEXIFFNumber(ByRef MD As Hashtable) As String
         Dim RetVal As String = ""
         Dim value_md As New Metadata_lite.MD_row
         Dim fnumber As Double = 0
