@@ -150,8 +150,7 @@ Public Class Metadata_lite
 
     Public ReadOnly Property EXIFDateTime() As Date
         Get
-            Dim row As MD_row = CType(MData.Item(EXIF_DateTime), MD_row)
-            Return CType(row.Value, Date)
+            Return CType(CType(MData.Item(EXIF_DateTime), MD_row).Value, Date)
         End Get
     End Property
 
@@ -776,15 +775,12 @@ Public Class Metadata_lite
     End Function
 
     Private Shared Function GetValueFromBlob(ByVal blob As System.Windows.Media.Imaging.BitmapMetadataBlob) As String
-        Dim barray() As Byte = blob.GetBlobValue
-        Return getByteString(barray)
+        Return getByteString(blob.GetBlobValue)
     End Function
 
     Public Shared Function getByteString(ByVal Val As Object) As String
         Dim vys As String = ""
         Try
-            Dim barray() As Byte = CType(Val, Byte())
-
             For Each bb As Byte In CType(Val, Byte())
                 ' Each byte is written as decimal digits after a "0x" prefix, separated by spaces.
                 ' For example, {1, 255} becomes "0x1 0x255", so anything parsing this text must
