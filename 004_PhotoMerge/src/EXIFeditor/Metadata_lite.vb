@@ -1091,7 +1091,7 @@ Public Class Metadata_lite
         Dim RetVal As Object = Nothing
         Dim s_Value As String = ""
         Dim Integer_part As Double = 0
-        Dim Desc_part As Double = 0
+        Dim Min_part As Double = 0
         Dim Sec_part As Double = 0
 
         Try
@@ -1104,10 +1104,10 @@ Public Class Metadata_lite
             ' consistent within one run.
             s_Value = Integer_part & "° "
 
-            Desc_part = Math.Floor((Value - Integer_part) * 60)
-            s_Value &= Desc_part & """ "
+            Min_part = Math.Floor((Value - Integer_part) * 60)
+            s_Value &= Min_part & """ "
 
-            Sec_part = Math.Round((Value - Integer_part - (Desc_part / 60)) * 3600, 2)
+            Sec_part = Math.Round((Value - Integer_part - (Min_part / 60)) * 3600, 2)
             s_Value &= Sec_part & "'"
 
             RetVal = GetGPSObject(s_Value)
