@@ -150,8 +150,7 @@ Public Class Metadata_lite
 
     Public ReadOnly Property EXIFDateTime() As Date
         Get
-            Dim row As MD_row = CType(MData.Item(EXIF_DateTime), MD_row)
-            Return CType(row.Value, Date)
+            Return CType(CType(MData.Item(EXIF_DateTime), MD_row).Value, Date)
         End Get
     End Property
 
@@ -776,15 +775,12 @@ Public Class Metadata_lite
     End Function
 
     Private Shared Function GetValueFromBlob(ByVal blob As System.Windows.Media.Imaging.BitmapMetadataBlob) As String
-        Dim barray() As Byte = blob.GetBlobValue
-        Return getByteString(barray)
+        Return getByteString(blob.GetBlobValue)
     End Function
 
     Public Shared Function getByteString(ByVal Val As Object) As String
         Dim vys As String = ""
         Try
-            Dim barray() As Byte = CType(Val, Byte())
-
             For Each bb As Byte In CType(Val, Byte())
                 ' Each byte is written as decimal digits after a "0x" prefix, separated by spaces.
                 ' For example, {1, 255} becomes "0x1 0x255", so anything parsing this text must
@@ -1095,7 +1091,7 @@ Public Class Metadata_lite
         Dim RetVal As Object = Nothing
         Dim s_Value As String = ""
         Dim Integer_part As Double = 0
-        Dim Desc_part As Double = 0
+        Dim Min_part As Double = 0
         Dim Sec_part As Double = 0
 
         Try
@@ -1108,10 +1104,10 @@ Public Class Metadata_lite
             ' consistent within one run.
             s_Value = Integer_part & "° "
 
-            Desc_part = Math.Floor((Value - Integer_part) * 60)
-            s_Value &= Desc_part & """ "
+            Min_part = Math.Floor((Value - Integer_part) * 60)
+            s_Value &= Min_part & """ "
 
-            Sec_part = Math.Round((Value - Integer_part - (Desc_part / 60)) * 3600, 2)
+            Sec_part = Math.Round((Value - Integer_part - (Min_part / 60)) * 3600, 2)
             s_Value &= Sec_part & "'"
 
             RetVal = GetGPSObject(s_Value)
@@ -1315,7 +1311,7 @@ Public Class Metadata_lite
     End Function
 
     ' Clona
-    Public Shared Function GetEXIFShutter(ByRef MD As Hashtable) As String
+    Public Shared Function GetEXIFFNumber(ByRef MD As Hashtable) As String
         Dim RetVal As String = ""
         Dim value_md As New Metadata_lite.MD_row
         Dim fnumber As Double = 0
