@@ -137,7 +137,7 @@ Public Class Orientace
             If running = False Then Exit For
             info = Nothing
         Next
-        StatusBar1.Text = String.Format(CStr(Msg.Item(36)), ListView1.Items.Count)
+        StatusBar1.Text = String.Format(Msg.Item(36), ListView1.Items.Count)
         ProgressBar1.Visible = False
         ToolBarButton1.Enabled = False
         Cursor.Current = Cursors.Default
@@ -192,12 +192,12 @@ Public Class Orientace
         End If
         bmp2 = New Bitmap(sirka, vyska)
 
-        g = Graphics.FromImage(CType(bmp2, System.Drawing.Image))
+        g = Graphics.FromImage(bmp2)
         br = New SolidBrush(Color.White)
         ' The rectangle is one pixel smaller than the bitmap because DrawRectangle covers width +
         ' 1 pixels; this keeps the border inside the cell.
-        r = CType(New Rectangle(0, 0, sirka - 1, vyska - 1), Rectangle)
-        p = CType(New Pen(Color.Gray, 1), Pen)
+        r = New Rectangle(0, 0, sirka - 1, vyska - 1)
+        p = New Pen(Color.Gray, 1)
 
         g.FillRectangle(br, r)
 
@@ -255,12 +255,12 @@ Public Class Orientace
         For Each lvi_ As ListViewItem In Me.ListView1.CheckedItems
             ' The item's position is also its thumbnail index in ImageList1.
             i = Me.ListView1.Items.IndexOf(lvi_)
-            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(CType(lvi_.SubItems(1).Text, String))))
+            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(lvi_.SubItems(1).Text)))
             Try
                 ' GetPropertyItem throws when the photo has no orientation tag (274); such photos
                 ' are rotated without it.
                 pi = img.GetPropertyItem(274)
-                pi.Value = CType(myPropItem, Byte())
+                pi.Value = myPropItem
                 img.SetPropertyItem(pi)
             Catch
             End Try
@@ -275,7 +275,7 @@ Public Class Orientace
             newdata.UpdateThumbnailImage(img)
             Try
                 img.Save(lvi_.SubItems(1).Text, info, encoderParams)
-                ImageList1.Images(CInt(i)) = VlozeniNahledu(img)
+                ImageList1.Images(i) = VlozeniNahledu(img)
             Catch ex As Exception
                 MsgBox(Msg.Item(3) & lvi_.SubItems(1).Text & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Msg.Item(2))
             End Try
@@ -396,7 +396,7 @@ Public Class Orientace
     ''' </summary>
     Private Sub StavovyRadek()
         pocet_zaskrtnutych = ListView1.CheckedItems.Count
-        StatusBar1.Text = String.Format(CStr(Msg.Item(42)), ListView1.Items.Count, pocet_zaskrtnutych)
+        StatusBar1.Text = String.Format(Msg.Item(42), ListView1.Items.Count, pocet_zaskrtnutych)
         Select Case pocet_zaskrtnutych
             Case 0
                 TextBox1.Text = Msg.Item(41)
@@ -422,10 +422,10 @@ Public Class Orientace
     ''' replaced.
     ''' </summary>
     Private Sub UlozitPopis(ByVal lvi As ListViewItem, ByVal NovyPopis As String)
-        Dim filename As String = lvi.SubItems(1).Text.ToString
+        Dim filename As String = lvi.SubItems(1).Text
         Dim filetemp As String = Path.GetTempFileName
         Dim bmp As Bitmap = New Bitmap(filename)
-        Dim exif As New ExifReader.ExifReader(CType(bmp, System.Drawing.Image))
+        Dim exif As New ExifReader.ExifReader(bmp)
         Try
             'Pokud nemá FOtka informaci o verzi EXIF
             If Not exif.IsPropertyDefined(ExifReader.ExifReader.PropertyTagId.ExifVer) Then
@@ -467,7 +467,7 @@ Public Class Orientace
     Private Sub Export()
         Dim ex As New ExportOptions
         ex.Tag = Me.Tag
-        ex.ShowDialog(CType(Me, IWin32Window))
+        ex.ShowDialog(Me)
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
