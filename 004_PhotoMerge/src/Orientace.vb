@@ -259,7 +259,7 @@ Public Class Orientace
             Try
                 ' GetPropertyItem throws when the photo has no orientation tag (274); such photos
                 ' are rotated without it.
-                pi = img.GetPropertyItem(274)
+                pi = img.GetPropertyItem(ExifReader.ExifReader.PropertyTagId.Orientation)
                 pi.Value = myPropItem
                 img.SetPropertyItem(pi)
             Catch
