@@ -85,7 +85,7 @@ Public Class Orientace
         Dim nazev As String
         Dim info As FileInfo = Nothing
         Dim DataObr As Struct_ImgData
-        Dim lvi As New ListViewItem
+        Dim lvi As ListViewItem
         Dim strinf As Struct_ObrInfo : strinf = Nothing
         i = 0
         With ProgressBar1
@@ -304,9 +304,8 @@ Public Class Orientace
         Dim j As Integer
         Dim encoders() As Imaging.ImageCodecInfo
         Dim info As Imaging.ImageCodecInfo = Nothing
-        Dim b As Integer : b = 0
         encoders = Imaging.ImageCodecInfo.GetImageEncoders()
-        For j = b To encoders.Length - 1
+        For j = 0 To encoders.Length - 1
             If encoders(j).MimeType = mimeType Then info = encoders(j)
         Next j
         Return info
@@ -348,7 +347,7 @@ Public Class Orientace
                 Case 3 'Vybrat pouze zvýarzněné
                     If lvi_.Selected = True Then lvi_.Checked = True
                 Case 4 'Vybrat fotky k automatickému otočení
-                    EXIFobrInfo = New Struct_ObrInfo : EXIFobrInfo = CType(lvi_.Tag, Struct_ObrInfo) 'načteme zaznam
+                    EXIFobrInfo = CType(lvi_.Tag, Struct_ObrInfo) 'načteme zaznam
                     img = New Bitmap(EXIFobrInfo.ImagePath) 'Načtení obr.
                     Try
                         res = ExifReader.ExifReader.EXIFread(img, al, "")(0)
@@ -378,8 +377,7 @@ Public Class Orientace
     Private Sub ListView1_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.AfterLabelEdit
         ' Label is Nothing when the edit is cancelled; nothing is written then.
         If e.Label Is Nothing Then Exit Sub
-        Dim NovyPopis As String = e.Label.ToString
-        UlozitPopis(CType(sender, System.Windows.Forms.ListView).Items(e.Item), NovyPopis)
+        UlozitPopis(CType(sender, System.Windows.Forms.ListView).Items(e.Item), e.Label)
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -535,12 +533,10 @@ Public Class Orientace
         If ListView1.SelectedItems.Count <> 1 Then Exit Sub
         Dim lvi As ListViewItem = ListView1.SelectedItems(0)
         Dim inf As Struct_ObrInfo = CType(lvi.Tag, Struct_ObrInfo)
-        Dim sr As StreamReader
         Label2.Text = Path.GetFileName(inf.ImagePath)
         EXIFdata.Clear()
         lv_exif.Items.Clear()
 
-        sr = New StreamReader(inf.ImagePath)
         Dim imgSource As Bitmap = System.Drawing.Image.FromFile(inf.ImagePath)
 
         Dim exiff As New ExifReader.ExifReader(imgSource)
@@ -554,7 +550,6 @@ Public Class Orientace
             lvit.SubItems.Add(data.Nazev)
             lvit.SubItems.Add(data.Value)
         Next
-        sr.Close()
         imgSource.Dispose()
         imgSource = Nothing
         exiff = Nothing
