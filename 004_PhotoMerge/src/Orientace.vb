@@ -463,9 +463,9 @@ Public Class Orientace
     End Sub
 
     Private Sub Export()
-        Dim ex As New ExportOptions
-        ex.Tag = Me.Tag
-        ex.ShowDialog(Me)
+        Dim dlg As New ExportOptions
+        dlg.Tag = Me.Tag
+        dlg.ShowDialog(Me)
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
