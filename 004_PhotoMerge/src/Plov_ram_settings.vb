@@ -31,7 +31,7 @@ Public Class Plov_ram_settings
         End Get
         Set(ByVal value As PlovouciRamStyl)
             Styl = value
-            Dim Houpak As Integer = Styl
+            Dim Vybrany As Integer = Styl
             Dim sb As RadioButton
             For Each c As Control In GroupBox1.Controls
                 If TypeOf (c) Is RadioButton Then
@@ -41,7 +41,7 @@ Public Class Plov_ram_settings
                     ' button's Tag and clears the border and text transparency boxes. Set this
                     ' property before RamecekON and PruhlednostON, or their values are lost. If
                     ' the chosen button is already checked, no event fires and nothing is cleared.
-                    If CInt(sb.Tag) = Houpak Then
+                    If CInt(sb.Tag) = Vybrany Then
                         sb.Checked = True
                     Else
                         sb.Checked = False
@@ -226,13 +226,13 @@ Public Class Plov_ram_settings
         Dim sb As RadioButton = Nothing
         Select Case Styl
             Case PlovouciRamStyl.BezVyplne
-                sb = CType(RadioButton4, RadioButton)
+                sb = RadioButton4
 
             Case PlovouciRamStyl.JednaBarva
-                sb = CType(RadioButton1, RadioButton)
+                sb = RadioButton1
 
             Case PlovouciRamStyl.Prechod
-                sb = CType(RadioButton2, RadioButton)
+                sb = RadioButton2
         End Select
 
         ' The 50 x 50 size must match the literal 50s used for the border and the text box.
