@@ -363,12 +363,12 @@ Public Class Plov_ram_settings
     ''' <summary>
     ''' A label's enabled state decides whether its colour box can be clicked.
     ''' </summary>
-    Private Sub label1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.EnabledChanged
+    Private Sub Label1_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.EnabledChanged
         PictureBox1.Enabled = Label1.Enabled
         AktualizujNahledy()
     End Sub
 
-    Private Sub label2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.EnabledChanged
+    Private Sub Label2_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.EnabledChanged
         PictureBox2.Enabled = Label2.Enabled
         AktualizujNahledy()
     End Sub
@@ -398,7 +398,7 @@ Public Class Plov_ram_settings
     ''' Any repaint of a colour box rebuilds the preview, so it is also drawn when the boxes first
     ''' appear.
     ''' </summary>
-    Private Sub PictureBox1_BackColorChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint, PictureBox2.Paint, PictureBox3.Paint
+    Private Sub PictureBox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint, PictureBox2.Paint, PictureBox3.Paint
         AktualizujNahledy()
     End Sub
 
