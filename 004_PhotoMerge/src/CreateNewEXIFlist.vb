@@ -46,25 +46,25 @@ Public Class CreateNewEXIFlist
 
     Private Sub FsButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FsButton1.Click
         Cursor.Current = Cursors.WaitCursor
-        Dim sReference, sNewcspub, sAdresa As String
+        Dim sNovy, sVzor, sAdresa As String
         Dim sKratkyJazyk As String
 
         sKratkyJazyk = DirectCast(FlatComboBox1.SelectedItem, PhotoMerge.EditEXIFNames.LangInfo).TwoLetter
-        sReference = s_soubor.Replace("??", sKratkyJazyk)
+        sNovy = s_soubor.Replace("??", sKratkyJazyk)
 
         sKratkyJazyk = DirectCast(FlatComboBox2.SelectedItem, PhotoMerge.EditEXIFNames.LangInfo).TwoLetter
-        sNewcspub = s_soubor.Replace("??", sKratkyJazyk)
+        sVzor = s_soubor.Replace("??", sKratkyJazyk)
 
         ' Both files are resolved next to the program's assembly, not in the current directory.
         sAdresa = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
 
-        sReference = sAdresa & "\" & sReference
-        sNewcspub = sAdresa & "\" & sNewcspub
+        sNovy = sAdresa & "\" & sNovy
+        sVzor = sAdresa & "\" & sVzor
         Try
             ' Copies the second combo's file to the first combo's name. Without overwrite, this
             ' fails if that file already exists, and the error goes to the status bar.
-            File.Copy(sNewcspub, sReference)
-            sb.Text = funkce.Msg(37) & " " & String.Format(funkce.Msg(76), sReference)
+            File.Copy(sVzor, sNovy)
+            sb.Text = funkce.Msg(37) & " " & String.Format(funkce.Msg(76), sNovy)
         Catch ex As Exception
             sb.Text = funkce.Msg(73) & " (" & ex.Message & ")"
         End Try
