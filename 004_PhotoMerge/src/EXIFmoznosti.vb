@@ -33,9 +33,7 @@ Public Class EXIFmoznosti
     'nacteni info o EXIFu obrazka
     Private Sub LoadEXIFdata(ByVal Soubor As String)
         Dim md As EXIFeditor.Metadata_lite = Nothing
-        Dim metadata As New System.Collections.Hashtable
-        Dim MDxml As New MDXMLclass
-        Dim dvMD As MDXMLclass.metadataRow = Nothing
+        Dim metadata As System.Collections.Hashtable
 
         Dim Nd As dbfoto.exifdataRow = Nothing
 
@@ -46,7 +44,7 @@ Public Class EXIFmoznosti
             metadata = md.Metadata
 
             dt.Clear()
-            For Each fromHashData As EXIFeditor.Metadata_lite.MD_row In CType(metadata.Values, IEnumerable)
+            For Each fromHashData As EXIFeditor.Metadata_lite.MD_row In metadata.Values
                 Nd = dt.NewRow
                 With Nd
                     .ExifChecked = False
@@ -110,7 +108,6 @@ Public Class EXIFmoznosti
 
 
     Private Sub GlassButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton1.Click
-        Dim exifTags As New ArrayList
         dgv.EndEdit()
 
         Dim ulozene() As String = My.Settings.CustomEXIFNames.Split("|"c)
