@@ -68,7 +68,6 @@ Public Class ExportOptions
     Private Sub NacteniSeznamuEXIF()
         Dim fname As String
         Dim cust As String
-        Dim EXIFdlg As EXIFmoznosti
         Dim img As Bitmap
         Dim li As ListViewItem
         Dim val As Integer
@@ -83,7 +82,6 @@ Public Class ExportOptions
             End If
         End With
         img = New Bitmap(fname)
-        EXIFdlg = New EXIFmoznosti
 
         ListView1.Items.Clear()
         ' Only tags present in the chosen picture are listed. The ID goes to subitem 1, which
@@ -170,7 +168,6 @@ Public Class ExportOptions
         End Try
 
         'data source
-        arraydata = New ArrayList
         arraydata = SeznamTagu()
 
         'write header
@@ -318,7 +315,6 @@ Public Class ExportOptions
         If RadioButton1.Checked = True Then
             Dim soubor As String
             Dim im As Drawing.Image
-            Dim EXIFdlg As EXIFmoznosti
             Dim det As Integer
 
             ' Only the first JPEG is read, so tags found only in other pictures are not exported.
@@ -326,7 +322,6 @@ Public Class ExportOptions
             If Directory.GetFiles(Me.Tag, "*.jp*g").Length = 0 Then Return svh
             soubor = Directory.GetFiles(Me.Tag, "*.jp*g")(0) 'pro maximalni rychlost - postaci jeden soubor
             im = Image.FromFile(soubor)
-            EXIFdlg = New EXIFmoznosti
             For Each det In im.PropertyIdList
                 With TagEX
                     .nazev = ExifReader.ExifReader.IdToName(det, ExifReader.ExifReader.GetEXIFnames(""), False)
