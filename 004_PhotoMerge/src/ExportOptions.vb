@@ -292,15 +292,15 @@ Public Class ExportOptions
         Cursor.Current = Cursors.Default
 
         'linklabel show
-        Dim heslo As String = String.Format(Msg(24), TextBox1.Text)
+        Dim zprava As String = String.Format(Msg(24), TextBox1.Text)
         If err Then
             MsgBox(Msg(25), MsgBoxStyle.Critical)
         Else
             With LinkLabel2
-                .Text = heslo
+                .Text = zprava
                 ' The last eight characters of the formatted message become the clickable part, so
                 ' Msg(24) must end with the word meant as the link.
-                .LinkArea = New System.Windows.Forms.LinkArea(heslo.Length - 8, 8)
+                .LinkArea = New System.Windows.Forms.LinkArea(zprava.Length - 8, 8)
                 .Visible = True
             End With
         End If
