@@ -540,7 +540,7 @@ Public Class ExportOptions
         HTMoutput += "<meta name='GENERATOR' content='PhotoMerge'>" & vbCrLf
         HTMoutput += "<title>PhotoMerge export: " & HTMo.Titulek & "</title>" & vbCrLf
         HTMoutput += "<style>" & vbCrLf
-        HTMoutput += "    body {font-family:" & HTMo.Pismo.FontFamily.Name.ToString & ";color:'" & ColorTranslator.ToHtml(HTMo.Bpisma) & "'};" & vbCrLf
+        HTMoutput += "    body {font-family:" & HTMo.Pismo.FontFamily.Name & ";color:'" & ColorTranslator.ToHtml(HTMo.Bpisma) & "'};" & vbCrLf
         HTMoutput += "    table,td {font: x-small; padding: 2px; empty-cells:show; border-collapse: separate};" & vbCrLf
         HTMoutput += "</style>" & vbCrLf
         HTMoutput += "</head>" & vbCrLf
@@ -605,8 +605,7 @@ Public Class ExportOptions
             ' the photo folder, where NahledExtractSave writes the thumbnails.
             HTMRadek += "<IMG SRC='./" & AdresarNahledu & "/" & nahled & "' width='" & HTMo.Nahled_sirka & "' height='" & HTMo.Nahled_vyska & "' BORDER='0' ALT='" & bublinka & "'></A><br />"
             HTMRadek += textPod & "</td>" & vbCrLf
-            Dim tg As String = Data2Text(f, EXData, BarvaPozadi)
-            HTMRadek += tg & vbCrLf
+            HTMRadek += Data2Text(f, EXData, BarvaPozadi) & vbCrLf
         Else
             HTMRadek += "<TD bgcolor='" & BarvaPozadi & "' align=center width='" & CInt(HTMo.Nahled_sirka * 1.2) & "'>"
             HTMRadek += "<A HREF='./" & odkaz & "' style='text-decoration:none'>"
