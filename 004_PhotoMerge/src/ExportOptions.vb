@@ -437,7 +437,7 @@ Public Class ExportOptions
         Next
         For Each LiNew In ListView1.Items
             'common tag in file
-            If CInt(LiNew.SubItems.Item(1).Text) = 37510 Then LiNew.Checked = True
+            If CInt(LiNew.SubItems.Item(1).Text) = ExifReader.ExifReader.PropertyTagId.UserComment Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 306 Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 33437 Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 37379 Then LiNew.Checked = True
@@ -641,7 +641,7 @@ Public Class ExportOptions
                 ' Cases 1 and 2 find text only when that tag ID is among the exported tags.
                 tg = ExifTagHodnoty(al, 306)
             Case 2
-                tg = ExifTagHodnoty(al, 37510)
+                tg = ExifTagHodnoty(al, ExifReader.ExifReader.PropertyTagId.UserComment)
             Case 3 'filename
                 tg = Path.GetFileName(f)
             Case 4 'filesize
