@@ -54,13 +54,11 @@ Public Class EditEXIFNames
 
             ' False overwrites the file; Encoding.Default must match the reader in ZmenaJazyka.
             Dim sw As New StreamWriter(sub_soubor, False, System.Text.Encoding.Default)
-            Dim s As String = ""
 
             For Each dr As DataRow In ds.Tables(0).Rows
                 ' ZmenaJazyka splits on ";" and reads the first three fields, so each line must
                 ' stay Tag;name;translation.
-                s = dr(0) & ";" & dr(1) & ";" & dr(2)
-                sw.WriteLine(s)
+                sw.WriteLine(dr(0) & ";" & dr(1) & ";" & dr(2))
             Next
 
             sb.Text = funkce.Msg.Item(37)
