@@ -81,7 +81,7 @@ Public Class Orientace
         ListView1.Items.Clear()
         ImageList1.Images.Clear()
         Dim pocet As Integer = Directory.GetFiles(CStr(Me.Tag), "*.jp*g").Length
-        Dim i, j, h As Integer
+        Dim i, w, h As Integer
         Dim nazev As String
         Dim info As FileInfo = Nothing
         Dim DataObr As Struct_ImgData
@@ -103,7 +103,7 @@ Public Class Orientace
                 DataObr.Popis = Metadata_lite.GetStringValue(CType(obrdata.Metadata.Item("Photo.UserComment"), EXIFeditor.Metadata_lite.MD_row))
                 DataObr.Nahled = Metadata_lite.GetThumnailImage(nazev, False, 300, 200)
                 Using obr As Image = Image.FromFile(nazev)
-                    j = obr.Width : h = obr.Height
+                    w = obr.Width : h = obr.Height
                 End Using
                 info = New FileInfo(nazev)
             Catch ex As Exception
@@ -122,7 +122,7 @@ Public Class Orientace
                 .SubItems.Add(nazev)
                 .Checked = False
                 strinf.ImagePath = nazev
-                strinf.comment = String.Format("{0} {1}x{2} {3}", Msg.Item(34), j, h, Msg.Item(28))
+                strinf.comment = String.Format("{0} {1}x{2} {3}", Msg.Item(34), w, h, Msg.Item(28))
                 strinf.Size = info.Length
                 ' Assigning the structure to Tag boxes a copy, so reusing strinf on the next pass
                 ' does not change earlier items.
