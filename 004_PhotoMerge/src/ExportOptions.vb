@@ -1,5 +1,5 @@
 Imports System.IO
-Imports PhotoMerge.ExifReader
+Imports ExifReader
 Imports System.Drawing.Imaging
 Imports System.Text
 Imports System.Data.OleDb
