@@ -1,5 +1,5 @@
 Imports System.IO
-Imports PhotoMerge.ExifReader
+Imports ExifReader
 Imports System.Drawing.Imaging
 Imports System.Text
 Imports System.Data.OleDb
@@ -68,7 +68,6 @@ Public Class ExportOptions
     Private Sub NacteniSeznamuEXIF()
         Dim fname As String
         Dim cust As String
-        Dim EXIFdlg As EXIFmoznosti
         Dim img As Bitmap
         Dim li As ListViewItem
         Dim val As Integer
@@ -83,7 +82,6 @@ Public Class ExportOptions
             End If
         End With
         img = New Bitmap(fname)
-        EXIFdlg = New EXIFmoznosti
 
         ListView1.Items.Clear()
         ' Only tags present in the chosen picture are listed. The ID goes to subitem 1, which
@@ -170,7 +168,6 @@ Public Class ExportOptions
         End Try
 
         'data source
-        arraydata = New ArrayList
         arraydata = SeznamTagu()
 
         'write header
@@ -295,15 +292,15 @@ Public Class ExportOptions
         Cursor.Current = Cursors.Default
 
         'linklabel show
-        Dim heslo As String = String.Format(Msg(24), TextBox1.Text)
+        Dim zprava As String = String.Format(Msg(24), TextBox1.Text)
         If err Then
             MsgBox(Msg(25), MsgBoxStyle.Critical)
         Else
             With LinkLabel2
-                .Text = heslo
+                .Text = zprava
                 ' The last eight characters of the formatted message become the clickable part, so
                 ' Msg(24) must end with the word meant as the link.
-                .LinkArea = New System.Windows.Forms.LinkArea(heslo.Length - 8, 8)
+                .LinkArea = New System.Windows.Forms.LinkArea(zprava.Length - 8, 8)
                 .Visible = True
             End With
         End If
@@ -318,7 +315,6 @@ Public Class ExportOptions
         If RadioButton1.Checked = True Then
             Dim soubor As String
             Dim im As Drawing.Image
-            Dim EXIFdlg As EXIFmoznosti
             Dim det As Integer
 
             ' Only the first JPEG is read, so tags found only in other pictures are not exported.
@@ -326,7 +322,6 @@ Public Class ExportOptions
             If Directory.GetFiles(Me.Tag, "*.jp*g").Length = 0 Then Return svh
             soubor = Directory.GetFiles(Me.Tag, "*.jp*g")(0) 'pro maximalni rychlost - postaci jeden soubor
             im = Image.FromFile(soubor)
-            EXIFdlg = New EXIFmoznosti
             For Each det In im.PropertyIdList
                 With TagEX
                     .nazev = ExifReader.ExifReader.IdToName(det, ExifReader.ExifReader.GetEXIFnames(""), False)
@@ -442,7 +437,7 @@ Public Class ExportOptions
         Next
         For Each LiNew In ListView1.Items
             'common tag in file
-            If CInt(LiNew.SubItems.Item(1).Text) = 37510 Then LiNew.Checked = True
+            If CInt(LiNew.SubItems.Item(1).Text) = ExifReader.ExifReader.PropertyTagId.UserComment Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 306 Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 33437 Then LiNew.Checked = True
             If CInt(LiNew.SubItems.Item(1).Text) = 37379 Then LiNew.Checked = True
@@ -545,7 +540,7 @@ Public Class ExportOptions
         HTMoutput += "<meta name='GENERATOR' content='PhotoMerge'>" & vbCrLf
         HTMoutput += "<title>PhotoMerge export: " & HTMo.Titulek & "</title>" & vbCrLf
         HTMoutput += "<style>" & vbCrLf
-        HTMoutput += "    body {font-family:" & HTMo.Pismo.FontFamily.Name.ToString & ";color:'" & ColorTranslator.ToHtml(HTMo.Bpisma) & "'};" & vbCrLf
+        HTMoutput += "    body {font-family:" & HTMo.Pismo.FontFamily.Name & ";color:'" & ColorTranslator.ToHtml(HTMo.Bpisma) & "'};" & vbCrLf
         HTMoutput += "    table,td {font: x-small; padding: 2px; empty-cells:show; border-collapse: separate};" & vbCrLf
         HTMoutput += "</style>" & vbCrLf
         HTMoutput += "</head>" & vbCrLf
@@ -610,8 +605,7 @@ Public Class ExportOptions
             ' the photo folder, where NahledExtractSave writes the thumbnails.
             HTMRadek += "<IMG SRC='./" & AdresarNahledu & "/" & nahled & "' width='" & HTMo.Nahled_sirka & "' height='" & HTMo.Nahled_vyska & "' BORDER='0' ALT='" & bublinka & "'></A><br />"
             HTMRadek += textPod & "</td>" & vbCrLf
-            Dim tg As String = Data2Text(f, EXData, BarvaPozadi)
-            HTMRadek += tg & vbCrLf
+            HTMRadek += Data2Text(f, EXData, BarvaPozadi) & vbCrLf
         Else
             HTMRadek += "<TD bgcolor='" & BarvaPozadi & "' align=center width='" & CInt(HTMo.Nahled_sirka * 1.2) & "'>"
             HTMRadek += "<A HREF='./" & odkaz & "' style='text-decoration:none'>"
@@ -647,7 +641,7 @@ Public Class ExportOptions
                 ' Cases 1 and 2 find text only when that tag ID is among the exported tags.
                 tg = ExifTagHodnoty(al, 306)
             Case 2
-                tg = ExifTagHodnoty(al, 37510)
+                tg = ExifTagHodnoty(al, ExifReader.ExifReader.PropertyTagId.UserComment)
             Case 3 'filename
                 tg = Path.GetFileName(f)
             Case 4 'filesize

@@ -81,11 +81,11 @@ Public Class Orientace
         ListView1.Items.Clear()
         ImageList1.Images.Clear()
         Dim pocet As Integer = Directory.GetFiles(CStr(Me.Tag), "*.jp*g").Length
-        Dim i, j, h As Integer
+        Dim i, w, h As Integer
         Dim nazev As String
         Dim info As FileInfo = Nothing
         Dim DataObr As Struct_ImgData
-        Dim lvi As New ListViewItem
+        Dim lvi As ListViewItem
         Dim strinf As Struct_ObrInfo : strinf = Nothing
         i = 0
         With ProgressBar1
@@ -103,7 +103,7 @@ Public Class Orientace
                 DataObr.Popis = Metadata_lite.GetStringValue(CType(obrdata.Metadata.Item("Photo.UserComment"), EXIFeditor.Metadata_lite.MD_row))
                 DataObr.Nahled = Metadata_lite.GetThumnailImage(nazev, False, 300, 200)
                 Using obr As Image = Image.FromFile(nazev)
-                    j = obr.Width : h = obr.Height
+                    w = obr.Width : h = obr.Height
                 End Using
                 info = New FileInfo(nazev)
             Catch ex As Exception
@@ -122,7 +122,7 @@ Public Class Orientace
                 .SubItems.Add(nazev)
                 .Checked = False
                 strinf.ImagePath = nazev
-                strinf.comment = String.Format("{0} {1}x{2} {3}", Msg.Item(34), j, h, Msg.Item(28))
+                strinf.comment = String.Format("{0} {1}x{2} {3}", Msg.Item(34), w, h, Msg.Item(28))
                 strinf.Size = info.Length
                 ' Assigning the structure to Tag boxes a copy, so reusing strinf on the next pass
                 ' does not change earlier items.
@@ -137,7 +137,7 @@ Public Class Orientace
             If running = False Then Exit For
             info = Nothing
         Next
-        StatusBar1.Text = String.Format(CStr(Msg.Item(36)), ListView1.Items.Count)
+        StatusBar1.Text = String.Format(Msg.Item(36), ListView1.Items.Count)
         ProgressBar1.Visible = False
         ToolBarButton1.Enabled = False
         Cursor.Current = Cursors.Default
@@ -192,12 +192,12 @@ Public Class Orientace
         End If
         bmp2 = New Bitmap(sirka, vyska)
 
-        g = Graphics.FromImage(CType(bmp2, System.Drawing.Image))
+        g = Graphics.FromImage(bmp2)
         br = New SolidBrush(Color.White)
         ' The rectangle is one pixel smaller than the bitmap because DrawRectangle covers width +
         ' 1 pixels; this keeps the border inside the cell.
-        r = CType(New Rectangle(0, 0, sirka - 1, vyska - 1), Rectangle)
-        p = CType(New Pen(Color.Gray, 1), Pen)
+        r = New Rectangle(0, 0, sirka - 1, vyska - 1)
+        p = New Pen(Color.Gray, 1)
 
         g.FillRectangle(br, r)
 
@@ -255,12 +255,12 @@ Public Class Orientace
         For Each lvi_ As ListViewItem In Me.ListView1.CheckedItems
             ' The item's position is also its thumbnail index in ImageList1.
             i = Me.ListView1.Items.IndexOf(lvi_)
-            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(CType(lvi_.SubItems(1).Text, String))))
+            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(lvi_.SubItems(1).Text)))
             Try
                 ' GetPropertyItem throws when the photo has no orientation tag (274); such photos
                 ' are rotated without it.
-                pi = img.GetPropertyItem(274)
-                pi.Value = CType(myPropItem, Byte())
+                pi = img.GetPropertyItem(ExifReader.ExifReader.PropertyTagId.Orientation)
+                pi.Value = myPropItem
                 img.SetPropertyItem(pi)
             Catch
             End Try
@@ -275,7 +275,7 @@ Public Class Orientace
             newdata.UpdateThumbnailImage(img)
             Try
                 img.Save(lvi_.SubItems(1).Text, info, encoderParams)
-                ImageList1.Images(CInt(i)) = VlozeniNahledu(img)
+                ImageList1.Images(i) = VlozeniNahledu(img)
             Catch ex As Exception
                 MsgBox(Msg.Item(3) & lvi_.SubItems(1).Text & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Msg.Item(2))
             End Try
@@ -304,9 +304,8 @@ Public Class Orientace
         Dim j As Integer
         Dim encoders() As Imaging.ImageCodecInfo
         Dim info As Imaging.ImageCodecInfo = Nothing
-        Dim b As Integer : b = 0
         encoders = Imaging.ImageCodecInfo.GetImageEncoders()
-        For j = b To encoders.Length - 1
+        For j = 0 To encoders.Length - 1
             If encoders(j).MimeType = mimeType Then info = encoders(j)
         Next j
         Return info
@@ -348,7 +347,7 @@ Public Class Orientace
                 Case 3 'Vybrat pouze zvýarzněné
                     If lvi_.Selected = True Then lvi_.Checked = True
                 Case 4 'Vybrat fotky k automatickému otočení
-                    EXIFobrInfo = New Struct_ObrInfo : EXIFobrInfo = CType(lvi_.Tag, Struct_ObrInfo) 'načteme zaznam
+                    EXIFobrInfo = CType(lvi_.Tag, Struct_ObrInfo) 'načteme zaznam
                     img = New Bitmap(EXIFobrInfo.ImagePath) 'Načtení obr.
                     Try
                         res = ExifReader.ExifReader.EXIFread(img, al, "")(0)
@@ -378,8 +377,7 @@ Public Class Orientace
     Private Sub ListView1_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.AfterLabelEdit
         ' Label is Nothing when the edit is cancelled; nothing is written then.
         If e.Label Is Nothing Then Exit Sub
-        Dim NovyPopis As String = e.Label.ToString
-        UlozitPopis(CType(sender, System.Windows.Forms.ListView).Items(e.Item), NovyPopis)
+        UlozitPopis(CType(sender, System.Windows.Forms.ListView).Items(e.Item), e.Label)
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -396,7 +394,7 @@ Public Class Orientace
     ''' </summary>
     Private Sub StavovyRadek()
         pocet_zaskrtnutych = ListView1.CheckedItems.Count
-        StatusBar1.Text = String.Format(CStr(Msg.Item(42)), ListView1.Items.Count, pocet_zaskrtnutych)
+        StatusBar1.Text = String.Format(Msg.Item(42), ListView1.Items.Count, pocet_zaskrtnutych)
         Select Case pocet_zaskrtnutych
             Case 0
                 TextBox1.Text = Msg.Item(41)
@@ -422,10 +420,10 @@ Public Class Orientace
     ''' replaced.
     ''' </summary>
     Private Sub UlozitPopis(ByVal lvi As ListViewItem, ByVal NovyPopis As String)
-        Dim filename As String = lvi.SubItems(1).Text.ToString
+        Dim filename As String = lvi.SubItems(1).Text
         Dim filetemp As String = Path.GetTempFileName
         Dim bmp As Bitmap = New Bitmap(filename)
-        Dim exif As New ExifReader.ExifReader(CType(bmp, System.Drawing.Image))
+        Dim exif As New ExifReader.ExifReader(bmp)
         Try
             'Pokud nemá FOtka informaci o verzi EXIF
             If Not exif.IsPropertyDefined(ExifReader.ExifReader.PropertyTagId.ExifVer) Then
@@ -465,9 +463,9 @@ Public Class Orientace
     End Sub
 
     Private Sub Export()
-        Dim ex As New ExportOptions
-        ex.Tag = Me.Tag
-        ex.ShowDialog(CType(Me, IWin32Window))
+        Dim dlg As New ExportOptions
+        dlg.Tag = Me.Tag
+        dlg.ShowDialog(Me)
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
@@ -535,12 +533,10 @@ Public Class Orientace
         If ListView1.SelectedItems.Count <> 1 Then Exit Sub
         Dim lvi As ListViewItem = ListView1.SelectedItems(0)
         Dim inf As Struct_ObrInfo = CType(lvi.Tag, Struct_ObrInfo)
-        Dim sr As StreamReader
         Label2.Text = Path.GetFileName(inf.ImagePath)
         EXIFdata.Clear()
         lv_exif.Items.Clear()
 
-        sr = New StreamReader(inf.ImagePath)
         Dim imgSource As Bitmap = System.Drawing.Image.FromFile(inf.ImagePath)
 
         Dim exiff As New ExifReader.ExifReader(imgSource)
@@ -554,7 +550,6 @@ Public Class Orientace
             lvit.SubItems.Add(data.Nazev)
             lvit.SubItems.Add(data.Value)
         Next
-        sr.Close()
         imgSource.Dispose()
         imgSource = Nothing
         exiff = Nothing
