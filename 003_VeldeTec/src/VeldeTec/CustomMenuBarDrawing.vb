@@ -43,7 +43,7 @@ Public Class CustomMenuBarDrawing
         DrawMenuBar(form.Handle)
     End Sub
 
-    Public Shared Function CreateBrush(ByVal form As Form, ByVal brmode As BrushStyle, ByVal color As Color, ByVal grcolor2 As Color, Optional ByVal grmode As Drawing2D.LinearGradientMode = 0) As IntPtr
+    Public Shared Function CreateBrush(ByVal form As Form, ByVal brmode As BrushStyle, ByVal color As Color, ByVal grcolor2 As Color, Optional ByVal grmode As Drawing2D.LinearGradientMode = Drawing2D.LinearGradientMode.Horizontal) As IntPtr
         If brmode = BrushStyle.SingleColorBrush Then
             BarBrush = CreateSolidBrush(ColorTranslator.ToOle(color))
         ElseIf brmode = BrushStyle.GradientColorBrush Then

@@ -198,7 +198,7 @@ Public Class MenuItemDrawing
 
         ' Nothing is drawn when the shortcut is hidden or is Shortcut.None, whose value is 0.
         If mi.ShowShortcut = False Then Return
-        If mi.Shortcut = 0 Then Return
+        If mi.Shortcut = Shortcut.None Then Return
 
 
         Dim nShortcut As Shortcut

@@ -1090,8 +1090,8 @@ Namespace VeldeTec
             ' MIN_MENU_HEIGHT, while an 18-pixel font gives 25 and is kept.
             If item_height < 25 Then item_height = MIN_MENU_HEIGHT
             e.ItemHeight = item_height
-            ' The 22-pixel floor applies only when the result is still below MIN_MENU_HEIGHT.
-            If e.ItemHeight < MIN_MENU_HEIGHT Then e.ItemHeight = 22
+            ' The MIN_MENU_HEIGHT floor applies only when the result is still below it.
+            If e.ItemHeight < MIN_MENU_HEIGHT Then e.ItemHeight = MIN_MENU_HEIGHT
 
 
             ' Width.
