@@ -13,9 +13,6 @@ Public Class MainMenuItemDrawing
     Public Shared Sub DrawMenuItem(ByVal e As DrawItemEventArgs, _
         ByVal menu_item As MenuItem)
 
-        Dim mi As MiriMexSkinner.MenuInfo
-        mi = MiriMexSkinner.GetMenuInfo(menu_item)
-
         ' Disabled items get the plain background and grayed text, never the hover or selection
         ' look.
         If CBool(e.State And DrawItemState.Disabled) Then
@@ -247,27 +244,23 @@ Public Class MainMenuItemDrawing
         mi = MiriMexSkinner.GetMenuInfo(menu_item)
         Dim pen As Pen
         Dim DrawRect As Rectangle
-        Dim SSCrntMenuItemSelRect As Rectangle
         If CBool(e.State And DrawItemState.HotLight) Then
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 1, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         ElseIf CBool(e.State And DrawItemState.Selected) Then
             ' The selected state starts the gradient at Y+2 so it lines up with the fill, which
             ' also starts at Y+2.
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 2, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         Else
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 1, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         End If
 
 

@@ -17,8 +17,6 @@ Public Class MenuItemDrawing
         ByVal e As System.Windows.Forms.DrawItemEventArgs, _
         ByVal mi As System.Windows.Forms.MenuItem)
 
-        Dim minfo As MiriMexSkinner.MenuInfo = MiriMexSkinner.GetMenuInfo(mi)
-
         ' Clear the backgound rectangle
         MenuItemDrawing.ClearBackGround(e, mi)
 
@@ -590,16 +588,12 @@ Public Class MenuItemDrawing
             Dim ichkrect As Rectangle
             ' The check image is drawn at 16x16, offset 3 pixels, so it sits inside the 19x19 box.
             ichkrect = New Rectangle(e.Bounds.X + 3, e.Bounds.Y + 3, 16, 16)
-            Dim bmp As System.Drawing.Bitmap
-
-            bmp = New System.Drawing.Bitmap(chkInfoImage, 16, 16)
             If mi.Enabled Then
                 e.Graphics.DrawImage(chkInfoImage, ichkrect)
             Else
                 ControlPaint.DrawImageDisabled(e.Graphics, chkInfoImage, _
                   ichkrect.X, ichkrect.Y, SystemColors.GrayText)
             End If
-            bmp.Dispose()
 
         End If
 
