@@ -239,22 +239,22 @@ Public Class MenuItemDrawing
         Dim PicBrush As Brush
         Dim minfo As MiriMexSkinner.MenuInfo = MiriMexSkinner.GetMenuInfo(mi)
         ' Step up picture area rectangle
-        Dim rectSelect As Rectangle = New Rectangle(e.Bounds.X - 1, e.Bounds.Y, Globals.PIC_AREA_SIZE, e.Bounds.Height)
+        Dim rectPicArea As Rectangle = New Rectangle(e.Bounds.X - 1, e.Bounds.Y, Globals.PIC_AREA_SIZE, e.Bounds.Height)
 
         If minfo.MenuBarItemFillStyle = Globals.MenuBarItemFillStyles.FillGradient Then 'Set fill style picture area filled with gradient
             If minfo.mnuStyle = Globals.MenuStyles.Custom Then
                 ' At an angle of 180 the gradient runs right to left, so SideBar_RightColor sits
                 ' at the right edge of the bar and SideBar_LeftColor at the left.
-                PicBrush = New LinearGradientBrush(rectSelect, minfo.SideBar_RightColor, minfo.SideBar_LeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, minfo.SideBar_RightColor, minfo.SideBar_LeftColor, 180, False)
                 'if Office 2003 XP Blue else if Office 2003 XP OliveGreen else if Office 2003 XP Silver else if Office 2003 XP Classic
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPBlue Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPB_SideBarRightColor, Globals.XPB_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPB_SideBarRightColor, Globals.XPB_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPOliveGreen Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPOG_SideBarRightColor, Globals.XPOG_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPOG_SideBarRightColor, Globals.XPOG_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPSilver Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPS_SideBarRightColor, Globals.XPS_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPS_SideBarRightColor, Globals.XPS_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPClassic Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPCL_SideBarRightColor, Globals.XPCL_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPCL_SideBarRightColor, Globals.XPCL_SideBarLeftColor, 180, False)
                 'if VS.NET XP Blue else if VS.NET XP OliveGreen else if VS.NET XP Silver else if VS.NET XP Classic
             ElseIf minfo.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPBlue Then
                 PicBrush = New SolidBrush(Globals.VSDNxpb_SideBarColor)
@@ -272,13 +272,13 @@ Public Class MenuItemDrawing
                 PicBrush = New SolidBrush(minfo.SideBar_LeftColor)
                 'if Office 2003 XP Blue else if Office 2003 XP OliveGreen else if Office 2003 XP Silver else if Office 2003 XP Classic
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPBlue Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPB_SideBarRightColor, Globals.XPB_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPB_SideBarRightColor, Globals.XPB_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPOliveGreen Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPOG_SideBarRightColor, Globals.XPOG_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPOG_SideBarRightColor, Globals.XPOG_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPSilver Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPS_SideBarRightColor, Globals.XPS_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPS_SideBarRightColor, Globals.XPS_SideBarLeftColor, 180, False)
             ElseIf minfo.mnuStyle = Globals.MenuStyles.Office2003_XPClassic Then
-                PicBrush = New LinearGradientBrush(rectSelect, Globals.XPCL_SideBarRightColor, Globals.XPCL_SideBarLeftColor, 180, False)
+                PicBrush = New LinearGradientBrush(rectPicArea, Globals.XPCL_SideBarRightColor, Globals.XPCL_SideBarLeftColor, 180, False)
                 'if VS.NET XP Blue else if VS.NET XP OliveGreen else if VS.NET XP Silver else if VS.NET XP Classic
             ElseIf minfo.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPBlue Then
                 PicBrush = New SolidBrush(Globals.VSDNxpb_SideBarColor)
@@ -291,7 +291,7 @@ Public Class MenuItemDrawing
             End If
         End If
 
-        e.Graphics.FillRectangle(PicBrush, rectSelect)
+        e.Graphics.FillRectangle(PicBrush, rectPicArea)
         PicBrush.Dispose()
     End Sub
 
@@ -357,16 +357,16 @@ Public Class MenuItemDrawing
             If minfo.Icon_Style = Globals.IconStyle.IconNone Then
                 e.Graphics.DrawImage(img, rectImg.X, rectImg.Y, rectImg.Width, rectImg.Height)
             ElseIf minfo.Icon_Style = Globals.IconStyle.IconShadow Then
-                Dim bitDisabled As Bitmap
-                bitDisabled = New Bitmap(img)
+                Dim bitShadow As Bitmap
+                bitShadow = New Bitmap(img)
                 Dim i, j As Integer
                 For i = 0 To 15
                     For j = 0 To 15
                         ' If pixel is nontransparent convert to gray
-                        If (bitDisabled.GetPixel(i, j).A > 32) Then
+                        If (bitShadow.GetPixel(i, j).A > 32) Then
                             ' Pixels with alpha above 32 become ControlDark, which turns the copy
                             ' into a flat silhouette. Fainter pixels are left as they are.
-                            bitDisabled.SetPixel(i, j, SystemColors.ControlDark)
+                            bitShadow.SetPixel(i, j, SystemColors.ControlDark)
                         End If
 
                     Next j
@@ -375,9 +375,9 @@ Public Class MenuItemDrawing
                 Dim rectShadow As Rectangle
                 rectShadow = rectImg
                 rectShadow.Offset(1, 1)
-                e.Graphics.DrawImage(bitDisabled, rectShadow, _
+                e.Graphics.DrawImage(bitShadow, rectShadow, _
                         0, 0, 16, 16, GraphicsUnit.Pixel)
-                bitDisabled.Dispose()
+                bitShadow.Dispose()
 
                 ' Draw original image normal position
                 rectImg.Offset(-1, -1)
