@@ -619,9 +619,9 @@ Namespace VeldeTec
 
         ' SideBar_RightColor
         <Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetSideBarRightColor(ByVal menu_item As MenuItem, ByVal menubar_rcolor As Color)
+        Sub SetSideBarRightColor(ByVal menu_item As MenuItem, ByVal sidebar_rcolor As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SideBar_RightColor = menubar_rcolor
+            menu_info.SideBar_RightColor = sidebar_rcolor
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 #End Region
@@ -635,9 +635,9 @@ Namespace VeldeTec
 
         ' SideBar_LeftColor
         <Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetSideBarLeftColor(ByVal menu_item As MenuItem, ByVal menubar_lcolor As Color)
+        Sub SetSideBarLeftColor(ByVal menu_item As MenuItem, ByVal sidebar_lcolor As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SideBar_LeftColor = menubar_lcolor
+            menu_info.SideBar_LeftColor = sidebar_lcolor
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 #End Region
@@ -680,9 +680,9 @@ Namespace VeldeTec
 
         ' BarColor
         <Browsable(False), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetBarColor(ByVal menu_item As MenuItem, ByVal shadow_color As Color)
+        Sub SetBarColor(ByVal menu_item As MenuItem, ByVal bar_color As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.m_BarColor = shadow_color
+            menu_info.m_BarColor = bar_color
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
