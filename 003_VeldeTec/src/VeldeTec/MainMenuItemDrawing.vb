@@ -299,10 +299,10 @@ Public Class MainMenuItemDrawing
         If mi.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPSilver Then pen = New Pen(Globals.VSDNxps_BorderColor)
         If mi.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPClassic Then pen = New Pen(Globals.VSDNxpcl_BorderColor)
 
-        ' For SSUMBMItem items, a horizontal strip is drawn first, starting 6 px down. The
+        ' For ShadowUnderMBMItem items, a horizontal strip is drawn first, starting 6 px down. The
         ' selection fill and border are then painted over it, so only the strip's right edge and
         ' outline, beyond the narrower fill, stay visible.
-        If mi.SSUMBMItem Then
+        If mi.ShadowUnderMBMItem Then
             Dim rct As New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 6, _
                 e.Bounds.Width - 3, _
@@ -314,7 +314,7 @@ Public Class MainMenuItemDrawing
             ' New Single(1) creates two elements, because VB array bounds give the upper index.
             blnd.Positions = New Single(1) {0.0F, 1.0F}
             blnd.Factors = New Single(1) {}
-            Dim rectpen As New Pen(mi.MBMItemSCol)
+            Dim rectpen As New Pen(mi.MBMItemShadowColor)
             ' A factor of 0.9 at the start and 0.1 at the end places the left side 90% toward
             ' m_BarColor and the right side 10% toward it.
             blnd.Factors(0) = 0.9F
@@ -322,7 +322,7 @@ Public Class MainMenuItemDrawing
 
             ' Create a linear gradient brush the size of the callout area.
             'Make the gradient go from mnuitm to MBMBar color.
-            Dim brushl As New LinearGradientBrush(rct, mi.MBMItemSCol, mi.m_BarColor, LinearGradientMode.Horizontal)
+            Dim brushl As New LinearGradientBrush(rct, mi.MBMItemShadowColor, mi.m_BarColor, LinearGradientMode.Horizontal)
             brushl.Blend = blnd
 
             e.Graphics.FillRectangle(brushl, rct)

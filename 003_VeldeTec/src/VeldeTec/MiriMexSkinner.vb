@@ -64,8 +64,8 @@ Namespace VeldeTec
             ''' </summary>
             Public MenuBarItemFillStyle As MenuBarItemFillStyles
             Public SideBarImage As Image
-            Public SSUMBMItem As Boolean = True
-            Public MBMItemSCol As Color = SystemColors.GrayText
+            Public ShadowUnderMBMItem As Boolean = True
+            Public MBMItemShadowColor As Color = SystemColors.GrayText
             Public MenuFont As Font = SystemInformation.MenuFont
             Public MenuFontColor As Color = Color.Black
             Public HiliteFont As Font = SystemInformation.MenuFont
@@ -417,14 +417,14 @@ Namespace VeldeTec
             ' This is a Boolean, so the IsNothing test is always False and the component-wide flag
             ' is always returned.
             If Not IsNothing(m_ShadowUnderMenuBarItem) Then Return m_ShadowUnderMenuBarItem
-            Return GetMenuInfo(menu_item).SSUMBMItem
+            Return GetMenuInfo(menu_item).ShadowUnderMBMItem
         End Function
 
         <Browsable(False), _
            DefaultValue(GetType(Boolean), Nothing)> _
         Sub SetShadowUnderMBMItem(ByVal menu_item As MenuItem, ByVal showshadow As Boolean)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SSUMBMItem = showshadow
+            menu_info.ShadowUnderMBMItem = showshadow
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
@@ -435,14 +435,14 @@ Namespace VeldeTec
         Function GetMenuBarMenuItemShadowColor(ByVal menu_item As MenuItem) As Color
             ' The Color is never Nothing, so the component-wide shadow colour always wins.
             If Not IsNothing(m_MenuBarItemShadowColor) Then Return m_MenuBarItemShadowColor
-            Return GetMenuInfo(menu_item).MBMItemSCol
+            Return GetMenuInfo(menu_item).MBMItemShadowColor
         End Function
 
         <Browsable(False), _
             DefaultValue(GetType(Color), Nothing)> _
         Sub SetMenuBarMenuItemShadowColor(ByVal menu_item As MenuItem, ByVal shadow_color As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.MBMItemSCol = shadow_color
+            menu_info.MBMItemShadowColor = shadow_color
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
