@@ -13,9 +13,6 @@ Public Class MainMenuItemDrawing
     Public Shared Sub DrawMenuItem(ByVal e As DrawItemEventArgs, _
         ByVal menu_item As MenuItem)
 
-        Dim mi As MiriMexSkinner.MenuInfo
-        mi = MiriMexSkinner.GetMenuInfo(menu_item)
-
         ' Disabled items get the plain background and grayed text, never the hover or selection
         ' look.
         If CBool(e.State And DrawItemState.Disabled) Then
@@ -247,27 +244,23 @@ Public Class MainMenuItemDrawing
         mi = MiriMexSkinner.GetMenuInfo(menu_item)
         Dim pen As Pen
         Dim DrawRect As Rectangle
-        Dim SSCrntMenuItemSelRect As Rectangle
         If CBool(e.State And DrawItemState.HotLight) Then
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 1, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         ElseIf CBool(e.State And DrawItemState.Selected) Then
             ' The selected state starts the gradient at Y+2 so it lines up with the fill, which
             ' also starts at Y+2.
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 2, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         Else
-            SSCrntMenuItemSelRect = New Rectangle(e.Bounds.X + 2, _
+            DrawRect = New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 1, _
                 e.Bounds.Width - 5, _
                 e.Bounds.Height - 2)
-            DrawRect = SSCrntMenuItemSelRect
         End If
 
 
@@ -306,10 +299,10 @@ Public Class MainMenuItemDrawing
         If mi.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPSilver Then pen = New Pen(Globals.VSDNxps_BorderColor)
         If mi.mnuStyle = Globals.MenuStyles.VSDotNetIDE_XPClassic Then pen = New Pen(Globals.VSDNxpcl_BorderColor)
 
-        ' For SSUMBMItem items, a horizontal strip is drawn first, starting 6 px down. The
+        ' For ShadowUnderMBMItem items, a horizontal strip is drawn first, starting 6 px down. The
         ' selection fill and border are then painted over it, so only the strip's right edge and
         ' outline, beyond the narrower fill, stay visible.
-        If mi.SSUMBMItem Then
+        If mi.ShadowUnderMBMItem Then
             Dim rct As New Rectangle(e.Bounds.X + 2, _
                 e.Bounds.Y + 6, _
                 e.Bounds.Width - 3, _
@@ -321,7 +314,7 @@ Public Class MainMenuItemDrawing
             ' New Single(1) creates two elements, because VB array bounds give the upper index.
             blnd.Positions = New Single(1) {0.0F, 1.0F}
             blnd.Factors = New Single(1) {}
-            Dim rectpen As New Pen(mi.MBMItemSCol)
+            Dim rectpen As New Pen(mi.MBMItemShadowColor)
             ' A factor of 0.9 at the start and 0.1 at the end places the left side 90% toward
             ' m_BarColor and the right side 10% toward it.
             blnd.Factors(0) = 0.9F
@@ -329,7 +322,7 @@ Public Class MainMenuItemDrawing
 
             ' Create a linear gradient brush the size of the callout area.
             'Make the gradient go from mnuitm to MBMBar color.
-            Dim brushl As New LinearGradientBrush(rct, mi.MBMItemSCol, mi.m_BarColor, LinearGradientMode.Horizontal)
+            Dim brushl As New LinearGradientBrush(rct, mi.MBMItemShadowColor, mi.m_BarColor, LinearGradientMode.Horizontal)
             brushl.Blend = blnd
 
             e.Graphics.FillRectangle(brushl, rct)

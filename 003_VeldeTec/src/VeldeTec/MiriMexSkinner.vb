@@ -64,8 +64,8 @@ Namespace VeldeTec
             ''' </summary>
             Public MenuBarItemFillStyle As MenuBarItemFillStyles
             Public SideBarImage As Image
-            Public SSUMBMItem As Boolean = True
-            Public MBMItemSCol As Color = SystemColors.GrayText
+            Public ShadowUnderMBMItem As Boolean = True
+            Public MBMItemShadowColor As Color = SystemColors.GrayText
             Public MenuFont As Font = SystemInformation.MenuFont
             Public MenuFontColor As Color = Color.Black
             Public HiliteFont As Font = SystemInformation.MenuFont
@@ -417,14 +417,14 @@ Namespace VeldeTec
             ' This is a Boolean, so the IsNothing test is always False and the component-wide flag
             ' is always returned.
             If Not IsNothing(m_ShadowUnderMenuBarItem) Then Return m_ShadowUnderMenuBarItem
-            Return GetMenuInfo(menu_item).SSUMBMItem
+            Return GetMenuInfo(menu_item).ShadowUnderMBMItem
         End Function
 
         <Browsable(False), _
            DefaultValue(GetType(Boolean), Nothing)> _
         Sub SetShadowUnderMBMItem(ByVal menu_item As MenuItem, ByVal showshadow As Boolean)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SSUMBMItem = showshadow
+            menu_info.ShadowUnderMBMItem = showshadow
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
@@ -435,14 +435,14 @@ Namespace VeldeTec
         Function GetMenuBarMenuItemShadowColor(ByVal menu_item As MenuItem) As Color
             ' The Color is never Nothing, so the component-wide shadow colour always wins.
             If Not IsNothing(m_MenuBarItemShadowColor) Then Return m_MenuBarItemShadowColor
-            Return GetMenuInfo(menu_item).MBMItemSCol
+            Return GetMenuInfo(menu_item).MBMItemShadowColor
         End Function
 
         <Browsable(False), _
             DefaultValue(GetType(Color), Nothing)> _
         Sub SetMenuBarMenuItemShadowColor(ByVal menu_item As MenuItem, ByVal shadow_color As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.MBMItemSCol = shadow_color
+            menu_info.MBMItemShadowColor = shadow_color
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
@@ -619,9 +619,9 @@ Namespace VeldeTec
 
         ' SideBar_RightColor
         <Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetSideBarRightColor(ByVal menu_item As MenuItem, ByVal menubar_rcolor As Color)
+        Sub SetSideBarRightColor(ByVal menu_item As MenuItem, ByVal sidebar_rcolor As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SideBar_RightColor = menubar_rcolor
+            menu_info.SideBar_RightColor = sidebar_rcolor
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 #End Region
@@ -635,9 +635,9 @@ Namespace VeldeTec
 
         ' SideBar_LeftColor
         <Category("Appearance"), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetSideBarLeftColor(ByVal menu_item As MenuItem, ByVal menubar_lcolor As Color)
+        Sub SetSideBarLeftColor(ByVal menu_item As MenuItem, ByVal sidebar_lcolor As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.SideBar_LeftColor = menubar_lcolor
+            menu_info.SideBar_LeftColor = sidebar_lcolor
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 #End Region
@@ -680,9 +680,9 @@ Namespace VeldeTec
 
         ' BarColor
         <Browsable(False), DefaultValue(GetType(Color), Nothing)> _
-        Sub SetBarColor(ByVal menu_item As MenuItem, ByVal shadow_color As Color)
+        Sub SetBarColor(ByVal menu_item As MenuItem, ByVal bar_color As Color)
             Dim menu_info As MenuInfo = GetMenuInfo(menu_item)
-            menu_info.m_BarColor = shadow_color
+            menu_info.m_BarColor = bar_color
             AddOrRemoveIfNecessary(menu_item, menu_info)
         End Sub
 
@@ -1090,8 +1090,8 @@ Namespace VeldeTec
             ' MIN_MENU_HEIGHT, while an 18-pixel font gives 25 and is kept.
             If item_height < 25 Then item_height = MIN_MENU_HEIGHT
             e.ItemHeight = item_height
-            ' The 22-pixel floor applies only when the result is still below MIN_MENU_HEIGHT.
-            If e.ItemHeight < MIN_MENU_HEIGHT Then e.ItemHeight = 22
+            ' The MIN_MENU_HEIGHT floor applies only when the result is still below it.
+            If e.ItemHeight < MIN_MENU_HEIGHT Then e.ItemHeight = MIN_MENU_HEIGHT
 
 
             ' Width.
