@@ -396,11 +396,9 @@ Partial Public Class Form1
 
         Dim bm_tmp_ramecek As Bitmap
         Dim solid As SolidBrush = Nothing
-        Dim soliid As SolidBrush = Nothing
         Dim ltbrush As LinearGradientBrush = Nothing
         Dim bm_barevny_pod_prohlednym_ramem As Bitmap = Nothing
 
-        Dim Median_RGB As Traitimage.Bitmaps.Traitements.FormatImage24 = Nothing
         'nastavení rámečku
         If CheckBox11.Checked Then
             plov_ram = My.Settings.PlovRam_styl
@@ -421,20 +419,16 @@ Partial Public Class Form1
             ' Ram is clamped first. Location is clamped before size, so the Right and Bottom
             ' checks work from the already clamped Left and Top.
             If Ram.Left < 0 Then
-                Dim points As PointF = New PointF(0, Ram.Y)
-                Ram.Location = points
+                Ram.Location = New PointF(0, Ram.Y)
             End If
             If Ram.Top < 0 Then
-                Dim points As PointF = New PointF(Ram.X, 0)
-                Ram.Location = points
+                Ram.Location = New PointF(Ram.X, 0)
             End If
             If Ram.Right > bmp.Width Then
-                Dim points As SizeF = New SizeF(bmp.Width - Ram.Left, Ram.Height)
-                Ram.Size = points
+                Ram.Size = New SizeF(bmp.Width - Ram.Left, Ram.Height)
             End If
             If Ram.Bottom > bmp.Height Then
-                Dim points As SizeF = New SizeF(Ram.Width, bmp.Height - Ram.Top)
-                Ram.Size = points
+                Ram.Size = New SizeF(Ram.Width, bmp.Height - Ram.Top)
 
             End If
             bm_tmp_ramecek = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
@@ -445,7 +439,6 @@ Partial Public Class Form1
 
                 bm_tmp_ramecek.Dispose()
                 bm_tmp_ramecek = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
-                Median_RGB = New Traitimage.Bitmaps.Traitements.FormatImage24()
                 Traitimage.Bitmaps.Traitements.FormatImage24.Median(bm_tmp_ramecek, 4)
                 gr.DrawImage(bm_tmp_ramecek, Ram)
 
@@ -457,7 +450,7 @@ Partial Public Class Form1
                 ' A Transparent brush under the default SourceOver compositing leaves the area
                 ' unchanged, so this style keeps whatever is already under Ram.
                 Case Is = Plov_ram_settings.PlovouciRamStyl.BezVyplne : solid = New SolidBrush(Color.Transparent) : gr.FillRectangle(solid, Ram)
-                Case Is = Plov_ram_settings.PlovouciRamStyl.JednaBarva : soliid = New SolidBrush(Barva1) : gr.FillRectangle(soliid, Ram)
+                Case Is = Plov_ram_settings.PlovouciRamStyl.JednaBarva : solid = New SolidBrush(Barva1) : gr.FillRectangle(solid, Ram)
                 Case Is = Plov_ram_settings.PlovouciRamStyl.Prechod : ltbrush = New LinearGradientBrush(Ram, Barva1, Barva2, smer_prechodu) : gr.FillRectangle(ltbrush, Ram)
             End Select
 
