@@ -88,15 +88,15 @@ Partial Public Class Form1
         Cursor.Current = Cursors.Default
 
         ' This runs after every finished run, including one that was stopped or aborted. An index
-        ' other than 0 to 2 leaves restretOption at the enum's default value.
+        ' other than 0 to 2 leaves restartOption at the enum's default value.
         If CheckBox17.Checked = True Then
-            Dim restretOption As WindowsController.Org.Mentalis.Utilities.RestartOptions
+            Dim restartOption As WindowsController.Org.Mentalis.Utilities.RestartOptions
             Select Case ComboBox3.SelectedIndex
-                Case Is = 0 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.PowerOff
-                Case Is = 1 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.LogOff
-                Case Is = 2 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.Reboot
+                Case Is = 0 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.PowerOff
+                Case Is = 1 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.LogOff
+                Case Is = 2 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.Reboot
             End Select
-            WindowsController.Org.Mentalis.Utilities.WinController.ExitWindows(restretOption, False)
+            WindowsController.Org.Mentalis.Utilities.WinController.ExitWindows(restartOption, False)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class Form1
 
         Dim jsouBarevne As Boolean = True
         Dim textdrawbrush As SolidBrush = New SolidBrush(vzorek.ForeColor)
-        Dim tewmpStringFormat As StringFormat = New StringFormat
+        Dim textdrawformat As StringFormat = New StringFormat
 
         Dim bily_okraj As m_bo
         Dim velikost_Bileho As Size
@@ -190,8 +190,8 @@ Partial Public Class Form1
         Dim width As Integer = 0
         Dim height As Integer = 0
 
-        tewmpStringFormat.FormatFlags = StringFormatFlags.FitBlackBox
-        tewmpStringFormat.Alignment = StringAlignment.Near
+        textdrawformat.FormatFlags = StringFormatFlags.FitBlackBox
+        textdrawformat.Alignment = StringAlignment.Near
 
         bmp_foto = Nothing
         bmp_fin = Nothing
@@ -351,7 +351,7 @@ Partial Public Class Form1
                     End If
 
                     If textdrawfont.Size > 0 Then
-                        VypisText(gr, CanFill, dbfr.text, textdrawfont, textdrawbrush, tewmpStringFormat)
+                        VypisText(gr, CanFill, dbfr.text, textdrawfont, textdrawbrush, textdrawformat)
                     End If
 
                     SaveEXIF(dbfr.fullpath, bmp_fin)
@@ -504,7 +504,6 @@ Partial Public Class Form1
     End Sub
 
     Private Function KvalitaJPG() As EncoderParameters
-        Dim local_quality As Long = TrackBar1.Value
         Dim myEncoderParameters As EncoderParameters = New EncoderParameters(1)
         ' Encoder.Quality takes a Long value, here taken from TrackBar2.
         myEncoderParameters.Param(0) = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(TrackBar2.Value))
@@ -536,9 +535,7 @@ Partial Public Class Form1
         width = width + (2 * ram.Width)
         height = height + (2 * ram.Height)
 
-        Dim rs As Size = New Size(width, height)
-
-        Return rs
+        Return New Size(width, height)
     End Function
 
     Private Function PoziceObr(ByRef bm As Bitmap, ByVal ir As Size, ByVal Bily_okraj As m_bo) As Point
