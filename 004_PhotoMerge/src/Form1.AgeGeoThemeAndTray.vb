@@ -236,11 +236,11 @@ Partial Public Class Form1
             lng = dbfr.GPS_long
             ' Looks up the nearest place for the stored GPS coordinates through the GeoNames web
             ' service.
-            geo = GeoNamesOrgWebservice.FindNearby(lat, lng, CType(3, GeoNamesDataStyle))
+            geo = GeoNamesOrgWebservice.FindNearby(lat, lng, GeoNamesDataStyle.Full)
             ' In hierarchy mode the single-part options are ignored. CheckBox33_CheckedChanged
             ' disables their checkboxes to match.
             If CheckBox33.Checked Then
-                parents = geo.Hierarchy(CType(3, GeoNamesDataStyle))
+                parents = geo.Hierarchy(GeoNamesDataStyle.Full)
                 For Each p As Geoname In parents
                     If p.Id <> 6295630 Then sstring.Add(p.Name) '6295630 id of Earth
                 Next

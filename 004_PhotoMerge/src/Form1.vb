@@ -182,7 +182,7 @@ Partial Public Class Form1
             InternetIsAvailable = False
         End Try
         Try
-            GeonamesIsAvailable = BenjaminSchroeter.GeoNames.GeoNamesOrgWebservice.FindNearby(50.08D, 14.42D, CType(3, BenjaminSchroeter.GeoNames.GeoNamesDataStyle)) IsNot Nothing
+            GeonamesIsAvailable = BenjaminSchroeter.GeoNames.GeoNamesOrgWebservice.FindNearby(50.08D, 14.42D, BenjaminSchroeter.GeoNames.GeoNamesDataStyle.Full) IsNot Nothing
         Catch ex As Exception
             GeonamesIsAvailable = False
         End Try
