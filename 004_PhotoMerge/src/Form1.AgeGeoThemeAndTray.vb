@@ -276,7 +276,7 @@ Partial Public Class Form1
     Private Sub GlassButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton15.Click
         Dim ofc As OpenFileDialog = New OpenFileDialog()
         With ofc
-            .Filter = CStr(Msg.Item(82))
+            .Filter = Msg.Item(82)
             If .ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
             graphics_file_tb.Text = .FileName
         End With
@@ -417,8 +417,8 @@ Partial Public Class Form1
             ' menu can show it again.
             Visible = Not WorkingOnBackground
             SplitContainer1.Enabled = Not WorkingOnBackground
-            NotifyIcon1.Text = CStr(Msg.Item(93))
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(), ToolTipIcon.Info)
+            NotifyIcon1.Text = Msg.Item(93)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(), ToolTipIcon.Info)
             ' The handler is removed before it is added, so repeated toggling never attaches
             ' Novysoubor more than once.
             RemoveHandler FileSystemWatcher1.Created, AddressOf Novysoubor
@@ -433,10 +433,10 @@ Partial Public Class Form1
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Exclamation)
             If Not IO.Directory.Exists(TextBox1.Text) Then
-                err.SetError(TextBox1, CStr(Msg.Item(88)))
+                err.SetError(TextBox1, Msg.Item(88))
             End If
             If Not IO.Directory.Exists(TextBox2.Text) Then
-                err.SetError(TextBox2, CStr(Msg.Item(88)))
+                err.SetError(TextBox2, Msg.Item(88))
                 ' Creating the missing output folder does not start watching. The button has to be
                 ' pressed again.
                 If TextBox2.Text <> "" AndAlso MsgBox(Msg.Item(92), MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -469,12 +469,12 @@ Partial Public Class Form1
         Dim path As String = e.FullPath
         Dim dbfotodatatemp As dbfoto.fotodataDataTable = Nothing
         Try
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(path), ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(path), ToolTipIcon.Info)
             My.Application.DoEvents()
             dbfotodatatemp = TextLoad(path)
             ' Only the first row that TextLoad returns is processed.
             akce(CType(dbfotodatatemp.Rows(0), dbfoto.fotodataRow))
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(), ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(), ToolTipIcon.Info)
         Catch ex As Exception
             ' Errors are only shown in the status bar, so one failed file does not stop the
             ' watcher.

@@ -78,7 +78,7 @@ Partial Public Class Form1
         ' The recount also runs when the dialog is cancelled, as long as the current path exists.
         If Directory.Exists(TextBox1.Text) Then
             PocetSouboru = GetPocetSouboru()
-            Me.status1.Text = String.Format(CStr(funkce.Msg(80)), PocetSouboru)
+            Me.status1.Text = String.Format(funkce.Msg(80), PocetSouboru)
             Me.PreviewPhotoSelectedIndex = 0
 
         End If

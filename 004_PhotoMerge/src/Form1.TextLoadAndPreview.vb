@@ -68,7 +68,7 @@ Partial Public Class Form1
         ' cx restarts at 0 here so that the status line counts photos from 1 to Rows.Count.
         For Each row In fotodataTable.Rows
             arr.Clear()
-            status1.Text = String.Format(CStr(Msg.Item((69))), cx + 1, fotodataTable.Rows.Count)
+            status1.Text = String.Format(Msg.Item(69), cx + 1, fotodataTable.Rows.Count)
             cx += 1
             ' Metadata is read once per row, and the same ex is passed to InfoRamecek below.
             ex = New EXIFeditor.Metadata_lite(row.fullpath)
@@ -273,7 +273,7 @@ Partial Public Class Form1
         If Directory.Exists(TextBox1.Text) Then
             err.SetError(TextBox1, "")
         Else
-            err.SetError(TextBox1, CStr(Msg.Item((72))))
+            err.SetError(TextBox1, Msg.Item(72))
             Exit Sub
         End If
         ' The dialog receives the folder through Tag and opens only after the folder was confirmed
@@ -421,8 +421,8 @@ Partial Public Class Form1
                                                 "Images-median.dll", _
                                                 "MiriMexComponent.dll"}
         Dim aboutstr As String = ""
-        aboutstr &= Msg.Item((15)) & Application.ProductName.ToString & " - " & atrd.Description.ToString & vbNewLine & vbNewLine
-        aboutstr &= Msg.Item((16)) & Application.ProductVersion.ToString & " (" & datum.ToLongDateString & " " & datum.ToShortTimeString & ")" & vbNewLine
+        aboutstr &= Msg.Item(15) & Application.ProductName.ToString & " - " & atrd.Description.ToString & vbNewLine & vbNewLine
+        aboutstr &= Msg.Item(16) & Application.ProductVersion.ToString & " (" & datum.ToLongDateString & " " & datum.ToShortTimeString & ")" & vbNewLine
         aboutstr &= ".NET Framework: " & Environment.Version.ToString & vbNewLine
         aboutstr &= "Copyright: " & atr.Copyright.ToString & vbNewLine
         aboutstr &= "web: http://www.fotoweb.example" & vbNewLine
@@ -432,9 +432,9 @@ Partial Public Class Form1
             aboutstr &= "   " & a & vbNewLine
         Next
         aboutstr &= vbNewLine
-        aboutstr &= Msg.Item((101)) & vbNewLine & "(es) Miguel Ortega" & vbNewLine
+        aboutstr &= Msg.Item(101) & vbNewLine & "(es) Miguel Ortega" & vbNewLine
         aboutstr &= vbNewLine
-        aboutstr &= Msg.Item((102))
+        aboutstr &= Msg.Item(102)
         aboutbox.Text = aboutstr
     End Sub
 
@@ -579,7 +579,7 @@ GetFoto:
     Private Sub use_my_photo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles use_my_photo.CheckedChanged
         If use_my_photo.Checked = True Then
             PreviewPhotoSelectedIndex = 0
-            status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
+            status1.Text = String.Format(Msg.Item(81), GetPreviewPhotoFilename)
         Else
             status1.Text = ""
             PreviewPhotoSelectedIndex = -1
@@ -603,7 +603,7 @@ GetFoto:
         Else
             PreviewPhotoSelectedIndex += 1
         End If
-        status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
+        status1.Text = String.Format(Msg.Item(81), GetPreviewPhotoFilename)
         status2.Text = System.IO.Path.GetFileName(GetPreviewPhotoFilename())
         DoPreviewUpdate()
 
