@@ -15,16 +15,16 @@ Partial Public Class Form1
         Dim fotodataTable As dbfoto.fotodataDataTable = New dbfoto.fotodataDataTable
         Dim row As dbfoto.fotodataRow = Nothing
         Dim file As FileInfo = Nothing
-        Dim odDo, geostring As String
+        Dim predpona, geostring As String
         geostring = ""
         Dim GPS As EXIFeditor.Metadata_lite.GPS
         GPS = New EXIFeditor.Metadata_lite.GPS
-        odDo = "Geo:"
+        predpona = "Geo:"
         Dim cx As Integer
-        Dim ex As Metadata_lite
+        Dim md As Metadata_lite
         Dim arr As New System.Collections.ArrayList
         file = Nothing
-        ex = Nothing
+        md = Nothing
         cx = 0
         ' With an empty name, every file in the TextBox1 folder whose extension starts with "jp"
         ' and ends with "g" is taken, for example .jpg and .jpeg. Each row starts with empty text
@@ -70,13 +70,13 @@ Partial Public Class Form1
             arr.Clear()
             status1.Text = String.Format(Msg.Item(69), cx + 1, fotodataTable.Rows.Count)
             cx += 1
-            ' Metadata is read once per row, and the same ex is passed to InfoRamecek below.
-            ex = New EXIFeditor.Metadata_lite(row.fullpath)
-            ex.ReadAllMetadata()
+            ' Metadata is read once per row, and the same md is passed to InfoRamecek below.
+            md = New EXIFeditor.Metadata_lite(row.fullpath)
+            md.ReadAllMetadata()
 
             ' Photos without GPS keep the 0 and 0 set when their row was created.
-            If EXIFeditor.Metadata_lite.ContainsGPS(ex.Metadata) Then
-                GPS = EXIFeditor.Metadata_lite.GPSinfo(ex.Metadata)
+            If EXIFeditor.Metadata_lite.ContainsGPS(md.Metadata) Then
+                GPS = EXIFeditor.Metadata_lite.GPSinfo(md.Metadata)
                 'souřadnice nechávám jak jsou, znaménkem se vyznačuje S a N a W a E
                 'každou zvlášť
                 row.GPS_lat = CDec(GPS.GPSLatitude)
@@ -98,7 +98,7 @@ Partial Public Class Form1
                 arr.Add(TextBox10.Text)
             End If
             If CheckBox5.Checked = True Then
-                arr.Add(InfoRamecek(ex))
+                arr.Add(InfoRamecek(md))
             End If
 
             '   statické informace o souboru
@@ -154,14 +154,14 @@ Partial Public Class Form1
                     Else
                         'zobrazím získaný řetězec (má dopředu místo a odstavec)
                         If CheckBox32.Checked = True Then
-                            ' The prefix is set on both branches because odDo keeps its value from
+                            ' The prefix is set on both branches because predpona keeps its value from
                             ' one photo to the next. The result is "[Geo:text]" or "[text]".
-                            odDo = "Geo:"
+                            predpona = "Geo:"
                         Else
-                            odDo = ""
+                            predpona = ""
 
                         End If
-                        arr.Add(String.Format("[{0}{1}]", odDo, geostring))
+                        arr.Add(String.Format("[{0}{1}]", predpona, geostring))
                     End If
                 Catch ex2 As Exception
                 End Try
