@@ -114,9 +114,7 @@ Partial Public Class Form1
         Dim LBI_Deti As ListboxItem_children = Nothing
         Dim dd As ChildrenData
         FlatComboBox1.Items.Clear()
-        For Each d As ChildrenData In Childrens
-            Dim rr As ChildrenData = d
-            dd = rr
+        For Each dd In Childrens
             LBI_Deti = New ListboxItem_children(dd.Name, dd.DateOfBirth)
             LBI_Deti.Tag = dd
             FlatComboBox1.Items.Add(LBI_Deti)
