@@ -551,11 +551,11 @@ Partial Public Class Form1
         formular.ShowDialog(Me)
     End Sub
 
-    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles display_map_chb.CheckedChanged
+    Private Sub display_map_chb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles display_map_chb.CheckedChanged
         GroupBox3.Enabled = display_map_chb.Checked
     End Sub
 
-    Private Sub CheckBox27_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged, RadioButton17.CheckedChanged, RadioButton18.CheckedChanged
+    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged, RadioButton17.CheckedChanged, RadioButton18.CheckedChanged
         CheckBox27.Enabled = RadioButton18.Checked
         VelikostCtrl1.Enabled = Not (RadioButton18.Checked And CheckBox27.Checked)
     End Sub
