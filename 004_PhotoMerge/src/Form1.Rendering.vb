@@ -175,7 +175,7 @@ Partial Public Class Form1
         Dim Rozliseni As m_rozl
         Dim bmp_fin As Bitmap = Nothing
         Dim bmp_OrginalFoto As Image = Nothing
-        Dim bmp_foto As Image = Nothing
+        Dim bmp_mapa As Image = Nothing
         Dim sizeobr As Size
         Dim pozice As Point
         Dim gr As Graphics = Nothing
@@ -193,7 +193,7 @@ Partial Public Class Form1
         textdrawformat.FormatFlags = StringFormatFlags.FitBlackBox
         textdrawformat.Alignment = StringAlignment.Near
 
-        bmp_foto = Nothing
+        bmp_mapa = Nothing
         bmp_fin = Nothing
         bmp_OrginalFoto = Nothing
         gr = Nothing
@@ -234,24 +234,24 @@ Partial Public Class Form1
 
                 If display_map_chb.Checked And InternetIsAvailable Then
 
-                    bmp_foto = GetGoogleMap(dbfr)
-                    If Not bmp_foto Is Nothing And RadioButton18.Checked = True And CheckBox27.Checked = True Then
-                        Dim mapa As Image = bmp_foto
+                    bmp_mapa = GetGoogleMap(dbfr)
+                    If Not bmp_mapa Is Nothing And RadioButton18.Checked = True And CheckBox27.Checked = True Then
+                        Dim mapa As Image = bmp_mapa
                         If bmp_OrginalFoto.Width < bmp_OrginalFoto.Height Then
                             ' The map width is scaled to the photo width for portrait photos, and
                             ' to the photo height for landscape ones, because the map is turned
                             ' there. Example: photo 2000 wide, map 640 wide: Truncate(312.5) = 312
                             ' %.
-                            bmp_foto = ImageScaleByPercent(bmp_foto, Math.Truncate(100 * bmp_OrginalFoto.Width / bmp_foto.Width))
+                            bmp_mapa = ImageScaleByPercent(bmp_mapa, Math.Truncate(100 * bmp_OrginalFoto.Width / bmp_mapa.Width))
                         Else
-                            bmp_foto = ImageScaleByPercent(bmp_foto, Math.Truncate(100 * bmp_OrginalFoto.Height / bmp_foto.Width))
+                            bmp_mapa = ImageScaleByPercent(bmp_mapa, Math.Truncate(100 * bmp_OrginalFoto.Height / bmp_mapa.Width))
                         End If
                         mapa.Dispose()
 
                     End If
                 End If
 
-                sizeobr = TotalSize(bmp_OrginalFoto, velikost_Bileho, m_vyska_prouzku, bily_okraj, bmp_foto)
+                sizeobr = TotalSize(bmp_OrginalFoto, velikost_Bileho, m_vyska_prouzku, bily_okraj, bmp_mapa)
 
                 'z natavení velikosti fotky na stránce
                 pozice = PoziceObr(bmp_OrginalFoto, velikost_Bileho, bily_okraj)
@@ -280,25 +280,25 @@ Partial Public Class Form1
                 ' Width and height are passed explicitly so the photo is drawn at its pixel size
                 ' and not rescaled by its DPI.
                 gr.DrawImage(bmp_OrginalFoto, pozice.X, pozice.Y, bmp_OrginalFoto.Width, bmp_OrginalFoto.Height)
-                If Not bmp_foto Is Nothing Then
+                If Not bmp_mapa Is Nothing Then
                     If RadioButton17.Checked = True Then
                         ' The map overlays the photo's bottom right corner, inset by 0.4 % of the
                         ' photo width on both axes. Example: width 4000 gives 16 px.
-                        gr.DrawImage(bmp_foto, pozice.X + bmp_OrginalFoto.Width - bmp_foto.Width - CInt(0.004 * bmp_OrginalFoto.Width), pozice.Y + bmp_OrginalFoto.Height - bmp_foto.Height - CInt(0.004 * bmp_OrginalFoto.Width))
+                        gr.DrawImage(bmp_mapa, pozice.X + bmp_OrginalFoto.Width - bmp_mapa.Width - CInt(0.004 * bmp_OrginalFoto.Width), pozice.Y + bmp_OrginalFoto.Height - bmp_mapa.Height - CInt(0.004 * bmp_OrginalFoto.Width))
                     Else
                         pen = New Pen(Color.Black, 2)
                         pen.DashStyle = Drawing2D.DashStyle.Dash
                         With gr
                             If bmp_OrginalFoto.Width < bmp_OrginalFoto.Height Then
-                                .DrawImage(bmp_foto, 0, sizeobr.Height - bmp_foto.Height)
-                                .DrawLine(pen, 0, sizeobr.Height - bmp_foto.Height, sizeobr.Width, sizeobr.Height - bmp_foto.Height)
+                                .DrawImage(bmp_mapa, 0, sizeobr.Height - bmp_mapa.Height)
+                                .DrawLine(pen, 0, sizeobr.Height - bmp_mapa.Height, sizeobr.Width, sizeobr.Height - bmp_mapa.Height)
                             Else
-                                ' RotateFlip changes bmp_foto in place. After the turn its width
+                                ' RotateFlip changes bmp_mapa in place. After the turn its width
                                 ' equals the former height, which TotalSize already added to the
                                 ' page width for landscape photos.
-                                bmp_foto.RotateFlip(RotateFlipType.Rotate270FlipNone)
-                                .DrawImage(bmp_foto, sizeobr.Width - bmp_foto.Width, 0)
-                                .DrawLine(pen, sizeobr.Width - bmp_foto.Width, 0, sizeobr.Width - bmp_foto.Width, sizeobr.Height)
+                                bmp_mapa.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                                .DrawImage(bmp_mapa, sizeobr.Width - bmp_mapa.Width, 0)
+                                .DrawLine(pen, sizeobr.Width - bmp_mapa.Width, 0, sizeobr.Width - bmp_mapa.Width, sizeobr.Height)
                             End If
 
                         End With
@@ -306,8 +306,8 @@ Partial Public Class Form1
                 End If
 
 
-                If Not bmp_foto Is Nothing Then bmp_foto.Dispose()
-                bmp_foto = Nothing
+                If Not bmp_mapa Is Nothing Then bmp_mapa.Dispose()
+                bmp_mapa = Nothing
 
                 If CheckBox9.Checked Then 'oble marginy
                     Dim m As Single = CSng(NumericUpDown4.Value)
