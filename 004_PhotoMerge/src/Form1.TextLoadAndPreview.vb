@@ -443,12 +443,12 @@ Partial Public Class Form1
         Dim verze As System.Version
         verze = objAssembly.GetName.Version
         Dim datum As New Date(2009, 1, 1)
-        Dim aktualni_dir As String = ""
-        aktualni_dir = My.Application.Info.DirectoryPath
-        aktualni_dir &= "\" & My.Application.Info.AssemblyName & ".exe"
+        Dim cesta_exe As String = ""
+        cesta_exe = My.Application.Info.DirectoryPath
+        cesta_exe &= "\" & My.Application.Info.AssemblyName & ".exe"
         ' The fixed date is kept only when GetLastWriteTime throws.
         Try
-            datum = System.IO.File.GetLastWriteTime(aktualni_dir)
+            datum = System.IO.File.GetLastWriteTime(cesta_exe)
         Catch ex As Exception
 
         End Try
@@ -490,7 +490,7 @@ Partial Public Class Form1
     Private Sub DoPreviewUpdate()
         Dim fotodataTable As dbfoto.fotodataDataTable
         Dim fotodataRow As dbfoto.fotodataRow = Nothing
-        Dim obr_route As Bitmap = Nothing
+        Dim obr_nahled As Bitmap = Nothing
 
         Try
             If update_preview.Checked = False Then
@@ -514,9 +514,9 @@ GetFoto:
             If fotodataTable.Rows.Count > 0 Then
                 fotodataRow = fotodataTable.Rows(0)
 
-                obr_route = GetRenderedBitmap(fotodataRow)
-                If obr_route Is Nothing Then Exit Sub
-                picDest.Image = obr_route
+                obr_nahled = GetRenderedBitmap(fotodataRow)
+                If obr_nahled Is Nothing Then Exit Sub
+                picDest.Image = obr_nahled
             End If
         Catch ex As Exception
             status1.Text = ex.Message
