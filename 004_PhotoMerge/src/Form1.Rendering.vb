@@ -558,9 +558,9 @@ Partial Public Class Form1
         Select Case Bily_okraj.Orientace
             Case Is = 0 'left
                 If w > h Then
-                    x = x + CInt(Bily_okraj.Velikost.Width)
+                    x = x + Bily_okraj.Velikost.Width
                 Else
-                    y = y + CInt(Bily_okraj.Velikost.Height)
+                    y = y + Bily_okraj.Velikost.Height
                 End If
             Case Is = 1
             Case Is = 2
