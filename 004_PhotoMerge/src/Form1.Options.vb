@@ -540,7 +540,7 @@ Partial Public Class Form1
                 str = str & GetMyAge("") & odd
             End If
         End If
-        ' A custom time text replaces the three time pieces. Geo can still be added next to it.
+        ' A custom place text replaces the three place pieces. Geo can still be added next to it.
         If CheckBox30.Checked Then
             casdi = TextBox3.Text & odd
         Else
