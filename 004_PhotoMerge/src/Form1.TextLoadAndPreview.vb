@@ -353,7 +353,7 @@ Partial Public Class Form1
     ''' Returns the Tag of the checked button, or 1 when none is checked.
     ''' </summary>
     Private Function GetPomerStranControl() As Integer
-        Dim ret As Integer = 1
+        Dim ret As Integer = PomerStran.Pomer15_10
         For Each rb As Control In Panel1.Controls
             If TypeOf (rb) Is RadioButton Then
                 Dim cr As RadioButton
