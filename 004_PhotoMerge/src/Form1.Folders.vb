@@ -125,8 +125,7 @@ Partial Public Class Form1
         If Directory.Exists(TextBox1.Text) Then
             ' The ".jpg" extension is matched case-insensitively (as "*.JPG" on Windows), not ".jpeg",
             ' and subfolders are not searched.
-            Dim Pocet As Integer = Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).Length
-            Return Pocet
+            Return Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).Length
         Else
             Return 0
         End If
