@@ -224,7 +224,7 @@ Partial Public Class Form1
     Private Function GetGeostring(ByRef dbfr As dbfoto.fotodataRow) As String
         Dim sGeo As String = ""
         Dim fullpath As String = ""
-        Dim sstring As ArrayList = New ArrayList
+        Dim casti As ArrayList = New ArrayList
         Dim geo As Geoname = Nothing
         Dim parents As List(Of Geoname) = Nothing
         Dim lat, lng As Decimal
@@ -240,17 +240,17 @@ Partial Public Class Form1
             If CheckBox33.Checked Then
                 parents = geo.Hierarchy(GeoNamesDataStyle.Full)
                 For Each p As Geoname In parents
-                    If p.Id <> 6295630 Then sstring.Add(p.Name) '6295630 id of Earth
+                    If p.Id <> 6295630 Then casti.Add(p.Name) '6295630 id of Earth
                 Next
                 ' The path is joined in the reverse of the order returned by Hierarchy.
-                sstring.Reverse()
-                sGeo = Join(sstring.ToArray, "/")
+                casti.Reverse()
+                sGeo = Join(casti.ToArray, "/")
             Else
-                If CheckBox28.Checked Then sstring.Add(geo.Name)
-                If CheckBox29.Checked Then sstring.Add(geo.CountryName)
+                If CheckBox28.Checked Then casti.Add(geo.Name)
+                If CheckBox29.Checked Then casti.Add(geo.CountryName)
                 ' Elevation needs a second web service call and gets an "m." suffix.
-                If CheckBox31.Checked Then sstring.Add(CType(GeoNamesOrgWebservice.GetElevation(lat, lng, CType(0, ElevationModel)), String) & "m.")
-                sGeo = Join(sstring.ToArray, ", ")
+                If CheckBox31.Checked Then casti.Add(CType(GeoNamesOrgWebservice.GetElevation(lat, lng, CType(0, ElevationModel)), String) & "m.")
+                sGeo = Join(casti.ToArray, ", ")
             End If
         Catch ex As Exception
             sGeo = ""
@@ -285,7 +285,7 @@ Partial Public Class Form1
     End Sub
     Private Sub GlassButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton16.Click
         If Not File.Exists(graphics_file_tb.Text) Then Exit Sub
-        Dim frmSvisly As Plov_Ram = Nothing
+        Dim frmGrafika As Plov_Ram = Nothing
         Dim ppoz As ProcentniPozice = New ProcentniPozice()
         Dim prozm As ProcentniVelikost = New ProcentniVelikost()
         Dim img As Image = Nothing
@@ -297,8 +297,8 @@ Partial Public Class Form1
             ' The overlay image is optional. The placement dialog opens even if loading failed and
             ' img is still Nothing.
             If File.Exists(graphics_file_tb.Text) Then img = Bitmap.FromFile(graphics_file_tb.Text)
-            frmSvisly = New Plov_Ram(ppoz, prozm, TypyRamecku.MalaGrafika, img, "")
-            With frmSvisly
+            frmGrafika = New Plov_Ram(ppoz, prozm, TypyRamecku.MalaGrafika, img, "")
+            With frmGrafika
                 .Vzorek = vzorek
                 ' The saved placement changes only when the dialog returns OK.
                 If .ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Try
