@@ -78,7 +78,7 @@ Partial Public Class Form1
         ' The recount also runs when the dialog is cancelled, as long as the current path exists.
         If Directory.Exists(TextBox1.Text) Then
             PocetSouboru = GetPocetSouboru()
-            Me.status1.Text = String.Format(CStr(funkce.Msg(80)), PocetSouboru)
+            Me.status1.Text = String.Format(funkce.Msg(80), PocetSouboru)
             Me.PreviewPhotoSelectedIndex = 0
 
         End If
@@ -125,8 +125,7 @@ Partial Public Class Form1
         If Directory.Exists(TextBox1.Text) Then
             ' The ".jpg" extension is matched case-insensitively (as "*.JPG" on Windows), not ".jpeg",
             ' and subfolders are not searched.
-            Dim Pocet As Integer = Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).Length
-            Return Pocet
+            Return Array.FindAll(Directory.GetFiles(TextBox1.Text), Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).Length
         Else
             Return 0
         End If

@@ -88,15 +88,15 @@ Partial Public Class Form1
         Cursor.Current = Cursors.Default
 
         ' This runs after every finished run, including one that was stopped or aborted. An index
-        ' other than 0 to 2 leaves restretOption at the enum's default value.
+        ' other than 0 to 2 leaves restartOption at the enum's default value.
         If CheckBox17.Checked = True Then
-            Dim restretOption As WindowsController.Org.Mentalis.Utilities.RestartOptions
+            Dim restartOption As WindowsController.Org.Mentalis.Utilities.RestartOptions
             Select Case ComboBox3.SelectedIndex
-                Case Is = 0 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.PowerOff
-                Case Is = 1 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.LogOff
-                Case Is = 2 : restretOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.Reboot
+                Case Is = 0 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.PowerOff
+                Case Is = 1 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.LogOff
+                Case Is = 2 : restartOption = WindowsController.Org.Mentalis.Utilities.RestartOptions.Reboot
             End Select
-            WindowsController.Org.Mentalis.Utilities.WinController.ExitWindows(restretOption, False)
+            WindowsController.Org.Mentalis.Utilities.WinController.ExitWindows(restartOption, False)
         End If
     End Sub
 
@@ -168,14 +168,14 @@ Partial Public Class Form1
 
         Dim jsouBarevne As Boolean = True
         Dim textdrawbrush As SolidBrush = New SolidBrush(vzorek.ForeColor)
-        Dim tewmpStringFormat As StringFormat = New StringFormat
+        Dim textdrawformat As StringFormat = New StringFormat
 
         Dim bily_okraj As m_bo
         Dim velikost_Bileho As Size
         Dim Rozliseni As m_rozl
         Dim bmp_fin As Bitmap = Nothing
         Dim bmp_OrginalFoto As Image = Nothing
-        Dim bmp_foto As Image = Nothing
+        Dim bmp_mapa As Image = Nothing
         Dim sizeobr As Size
         Dim pozice As Point
         Dim gr As Graphics = Nothing
@@ -190,10 +190,10 @@ Partial Public Class Form1
         Dim width As Integer = 0
         Dim height As Integer = 0
 
-        tewmpStringFormat.FormatFlags = StringFormatFlags.FitBlackBox
-        tewmpStringFormat.Alignment = StringAlignment.Near
+        textdrawformat.FormatFlags = StringFormatFlags.FitBlackBox
+        textdrawformat.Alignment = StringAlignment.Near
 
-        bmp_foto = Nothing
+        bmp_mapa = Nothing
         bmp_fin = Nothing
         bmp_OrginalFoto = Nothing
         gr = Nothing
@@ -234,24 +234,24 @@ Partial Public Class Form1
 
                 If display_map_chb.Checked And InternetIsAvailable Then
 
-                    bmp_foto = GetGoogleMap(dbfr)
-                    If Not bmp_foto Is Nothing And RadioButton18.Checked = True And CheckBox27.Checked = True Then
-                        Dim mapa As Image = bmp_foto
+                    bmp_mapa = GetGoogleMap(dbfr)
+                    If Not bmp_mapa Is Nothing And RadioButton18.Checked = True And CheckBox27.Checked = True Then
+                        Dim mapa As Image = bmp_mapa
                         If bmp_OrginalFoto.Width < bmp_OrginalFoto.Height Then
                             ' The map width is scaled to the photo width for portrait photos, and
                             ' to the photo height for landscape ones, because the map is turned
                             ' there. Example: photo 2000 wide, map 640 wide: Truncate(312.5) = 312
                             ' %.
-                            bmp_foto = ImageScaleByPercent(bmp_foto, Math.Truncate(100 * bmp_OrginalFoto.Width / bmp_foto.Width))
+                            bmp_mapa = ImageScaleByPercent(bmp_mapa, Math.Truncate(100 * bmp_OrginalFoto.Width / bmp_mapa.Width))
                         Else
-                            bmp_foto = ImageScaleByPercent(bmp_foto, Math.Truncate(100 * bmp_OrginalFoto.Height / bmp_foto.Width))
+                            bmp_mapa = ImageScaleByPercent(bmp_mapa, Math.Truncate(100 * bmp_OrginalFoto.Height / bmp_mapa.Width))
                         End If
                         mapa.Dispose()
 
                     End If
                 End If
 
-                sizeobr = TotalSize(bmp_OrginalFoto, velikost_Bileho, m_vyska_prouzku, bily_okraj, bmp_foto)
+                sizeobr = TotalSize(bmp_OrginalFoto, velikost_Bileho, m_vyska_prouzku, bily_okraj, bmp_mapa)
 
                 'z natavení velikosti fotky na stránce
                 pozice = PoziceObr(bmp_OrginalFoto, velikost_Bileho, bily_okraj)
@@ -280,25 +280,25 @@ Partial Public Class Form1
                 ' Width and height are passed explicitly so the photo is drawn at its pixel size
                 ' and not rescaled by its DPI.
                 gr.DrawImage(bmp_OrginalFoto, pozice.X, pozice.Y, bmp_OrginalFoto.Width, bmp_OrginalFoto.Height)
-                If Not bmp_foto Is Nothing Then
+                If Not bmp_mapa Is Nothing Then
                     If RadioButton17.Checked = True Then
                         ' The map overlays the photo's bottom right corner, inset by 0.4 % of the
                         ' photo width on both axes. Example: width 4000 gives 16 px.
-                        gr.DrawImage(bmp_foto, pozice.X + bmp_OrginalFoto.Width - bmp_foto.Width - CInt(0.004 * bmp_OrginalFoto.Width), pozice.Y + bmp_OrginalFoto.Height - bmp_foto.Height - CInt(0.004 * bmp_OrginalFoto.Width))
+                        gr.DrawImage(bmp_mapa, pozice.X + bmp_OrginalFoto.Width - bmp_mapa.Width - CInt(0.004 * bmp_OrginalFoto.Width), pozice.Y + bmp_OrginalFoto.Height - bmp_mapa.Height - CInt(0.004 * bmp_OrginalFoto.Width))
                     Else
                         pen = New Pen(Color.Black, 2)
                         pen.DashStyle = Drawing2D.DashStyle.Dash
                         With gr
                             If bmp_OrginalFoto.Width < bmp_OrginalFoto.Height Then
-                                .DrawImage(bmp_foto, 0, sizeobr.Height - bmp_foto.Height)
-                                .DrawLine(pen, 0, sizeobr.Height - bmp_foto.Height, sizeobr.Width, sizeobr.Height - bmp_foto.Height)
+                                .DrawImage(bmp_mapa, 0, sizeobr.Height - bmp_mapa.Height)
+                                .DrawLine(pen, 0, sizeobr.Height - bmp_mapa.Height, sizeobr.Width, sizeobr.Height - bmp_mapa.Height)
                             Else
-                                ' RotateFlip changes bmp_foto in place. After the turn its width
+                                ' RotateFlip changes bmp_mapa in place. After the turn its width
                                 ' equals the former height, which TotalSize already added to the
                                 ' page width for landscape photos.
-                                bmp_foto.RotateFlip(RotateFlipType.Rotate270FlipNone)
-                                .DrawImage(bmp_foto, sizeobr.Width - bmp_foto.Width, 0)
-                                .DrawLine(pen, sizeobr.Width - bmp_foto.Width, 0, sizeobr.Width - bmp_foto.Width, sizeobr.Height)
+                                bmp_mapa.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                                .DrawImage(bmp_mapa, sizeobr.Width - bmp_mapa.Width, 0)
+                                .DrawLine(pen, sizeobr.Width - bmp_mapa.Width, 0, sizeobr.Width - bmp_mapa.Width, sizeobr.Height)
                             End If
 
                         End With
@@ -306,8 +306,8 @@ Partial Public Class Form1
                 End If
 
 
-                If Not bmp_foto Is Nothing Then bmp_foto.Dispose()
-                bmp_foto = Nothing
+                If Not bmp_mapa Is Nothing Then bmp_mapa.Dispose()
+                bmp_mapa = Nothing
 
                 If CheckBox9.Checked Then 'oble marginy
                     Dim m As Single = CSng(NumericUpDown4.Value)
@@ -351,7 +351,7 @@ Partial Public Class Form1
                     End If
 
                     If textdrawfont.Size > 0 Then
-                        VypisText(gr, CanFill, dbfr.text, textdrawfont, textdrawbrush, tewmpStringFormat)
+                        VypisText(gr, CanFill, dbfr.text, textdrawfont, textdrawbrush, textdrawformat)
                     End If
 
                     SaveEXIF(dbfr.fullpath, bmp_fin)
@@ -396,11 +396,9 @@ Partial Public Class Form1
 
         Dim bm_tmp_ramecek As Bitmap
         Dim solid As SolidBrush = Nothing
-        Dim soliid As SolidBrush = Nothing
         Dim ltbrush As LinearGradientBrush = Nothing
         Dim bm_barevny_pod_prohlednym_ramem As Bitmap = Nothing
 
-        Dim Median_RGB As Traitimage.Bitmaps.Traitements.FormatImage24 = Nothing
         'nastavení rámečku
         If CheckBox11.Checked Then
             plov_ram = My.Settings.PlovRam_styl
@@ -421,20 +419,16 @@ Partial Public Class Form1
             ' Ram is clamped first. Location is clamped before size, so the Right and Bottom
             ' checks work from the already clamped Left and Top.
             If Ram.Left < 0 Then
-                Dim points As PointF = New PointF(0, Ram.Y)
-                Ram.Location = points
+                Ram.Location = New PointF(0, Ram.Y)
             End If
             If Ram.Top < 0 Then
-                Dim points As PointF = New PointF(Ram.X, 0)
-                Ram.Location = points
+                Ram.Location = New PointF(Ram.X, 0)
             End If
             If Ram.Right > bmp.Width Then
-                Dim points As SizeF = New SizeF(bmp.Width - Ram.Left, Ram.Height)
-                Ram.Size = points
+                Ram.Size = New SizeF(bmp.Width - Ram.Left, Ram.Height)
             End If
             If Ram.Bottom > bmp.Height Then
-                Dim points As SizeF = New SizeF(Ram.Width, bmp.Height - Ram.Top)
-                Ram.Size = points
+                Ram.Size = New SizeF(Ram.Width, bmp.Height - Ram.Top)
 
             End If
             bm_tmp_ramecek = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
@@ -445,7 +439,6 @@ Partial Public Class Form1
 
                 bm_tmp_ramecek.Dispose()
                 bm_tmp_ramecek = bmp.Clone(Ram, Drawing.Imaging.PixelFormat.Format32bppArgb)
-                Median_RGB = New Traitimage.Bitmaps.Traitements.FormatImage24()
                 Traitimage.Bitmaps.Traitements.FormatImage24.Median(bm_tmp_ramecek, 4)
                 gr.DrawImage(bm_tmp_ramecek, Ram)
 
@@ -457,7 +450,7 @@ Partial Public Class Form1
                 ' A Transparent brush under the default SourceOver compositing leaves the area
                 ' unchanged, so this style keeps whatever is already under Ram.
                 Case Is = Plov_ram_settings.PlovouciRamStyl.BezVyplne : solid = New SolidBrush(Color.Transparent) : gr.FillRectangle(solid, Ram)
-                Case Is = Plov_ram_settings.PlovouciRamStyl.JednaBarva : soliid = New SolidBrush(Barva1) : gr.FillRectangle(soliid, Ram)
+                Case Is = Plov_ram_settings.PlovouciRamStyl.JednaBarva : solid = New SolidBrush(Barva1) : gr.FillRectangle(solid, Ram)
                 Case Is = Plov_ram_settings.PlovouciRamStyl.Prechod : ltbrush = New LinearGradientBrush(Ram, Barva1, Barva2, smer_prechodu) : gr.FillRectangle(ltbrush, Ram)
             End Select
 
@@ -511,7 +504,6 @@ Partial Public Class Form1
     End Sub
 
     Private Function KvalitaJPG() As EncoderParameters
-        Dim local_quality As Long = TrackBar1.Value
         Dim myEncoderParameters As EncoderParameters = New EncoderParameters(1)
         ' Encoder.Quality takes a Long value, here taken from TrackBar2.
         myEncoderParameters.Param(0) = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(TrackBar2.Value))
@@ -543,9 +535,7 @@ Partial Public Class Form1
         width = width + (2 * ram.Width)
         height = height + (2 * ram.Height)
 
-        Dim rs As Size = New Size(width, height)
-
-        Return rs
+        Return New Size(width, height)
     End Function
 
     Private Function PoziceObr(ByRef bm As Bitmap, ByVal ir As Size, ByVal Bily_okraj As m_bo) As Point
@@ -568,9 +558,9 @@ Partial Public Class Form1
         Select Case Bily_okraj.Orientace
             Case Is = 0 'left
                 If w > h Then
-                    x = x + CInt(Bily_okraj.Velikost.Width)
+                    x = x + Bily_okraj.Velikost.Width
                 Else
-                    y = y + CInt(Bily_okraj.Velikost.Height)
+                    y = y + Bily_okraj.Velikost.Height
                 End If
             Case Is = 1
             Case Is = 2

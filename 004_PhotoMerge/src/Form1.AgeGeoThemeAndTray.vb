@@ -114,9 +114,7 @@ Partial Public Class Form1
         Dim LBI_Deti As ListboxItem_children = Nothing
         Dim dd As ChildrenData
         FlatComboBox1.Items.Clear()
-        For Each d As ChildrenData In Childrens
-            Dim rr As ChildrenData = d
-            dd = rr
+        For Each dd In Childrens
             LBI_Deti = New ListboxItem_children(dd.Name, dd.DateOfBirth)
             LBI_Deti.Tag = dd
             FlatComboBox1.Items.Add(LBI_Deti)
@@ -226,7 +224,7 @@ Partial Public Class Form1
     Private Function GetGeostring(ByRef dbfr As dbfoto.fotodataRow) As String
         Dim sGeo As String = ""
         Dim fullpath As String = ""
-        Dim sstring As ArrayList = New ArrayList
+        Dim casti As ArrayList = New ArrayList
         Dim geo As Geoname = Nothing
         Dim parents As List(Of Geoname) = Nothing
         Dim lat, lng As Decimal
@@ -236,23 +234,23 @@ Partial Public Class Form1
             lng = dbfr.GPS_long
             ' Looks up the nearest place for the stored GPS coordinates through the GeoNames web
             ' service.
-            geo = GeoNamesOrgWebservice.FindNearby(lat, lng, CType(3, GeoNamesDataStyle))
+            geo = GeoNamesOrgWebservice.FindNearby(lat, lng, GeoNamesDataStyle.Full)
             ' In hierarchy mode the single-part options are ignored. CheckBox33_CheckedChanged
             ' disables their checkboxes to match.
             If CheckBox33.Checked Then
-                parents = geo.Hierarchy(CType(3, GeoNamesDataStyle))
+                parents = geo.Hierarchy(GeoNamesDataStyle.Full)
                 For Each p As Geoname In parents
-                    If p.Id <> 6295630 Then sstring.Add(p.Name) '6295630 id of Earth
+                    If p.Id <> 6295630 Then casti.Add(p.Name) '6295630 id of Earth
                 Next
                 ' The path is joined in the reverse of the order returned by Hierarchy.
-                sstring.Reverse()
-                sGeo = Join(sstring.ToArray, "/")
+                casti.Reverse()
+                sGeo = Join(casti.ToArray, "/")
             Else
-                If CheckBox28.Checked Then sstring.Add(geo.Name)
-                If CheckBox29.Checked Then sstring.Add(geo.CountryName)
+                If CheckBox28.Checked Then casti.Add(geo.Name)
+                If CheckBox29.Checked Then casti.Add(geo.CountryName)
                 ' Elevation needs a second web service call and gets an "m." suffix.
-                If CheckBox31.Checked Then sstring.Add(CType(GeoNamesOrgWebservice.GetElevation(lat, lng, CType(0, ElevationModel)), String) & "m.")
-                sGeo = Join(sstring.ToArray, ", ")
+                If CheckBox31.Checked Then casti.Add(CType(GeoNamesOrgWebservice.GetElevation(lat, lng, CType(0, ElevationModel)), String) & "m.")
+                sGeo = Join(casti.ToArray, ", ")
             End If
         Catch ex As Exception
             sGeo = ""
@@ -276,7 +274,7 @@ Partial Public Class Form1
     Private Sub GlassButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton15.Click
         Dim ofc As OpenFileDialog = New OpenFileDialog()
         With ofc
-            .Filter = CStr(Msg.Item(82))
+            .Filter = Msg.Item(82)
             If .ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
             graphics_file_tb.Text = .FileName
         End With
@@ -287,7 +285,7 @@ Partial Public Class Form1
     End Sub
     Private Sub GlassButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton16.Click
         If Not File.Exists(graphics_file_tb.Text) Then Exit Sub
-        Dim frmSvisly As Plov_Ram = Nothing
+        Dim frmGrafika As Plov_Ram = Nothing
         Dim ppoz As ProcentniPozice = New ProcentniPozice()
         Dim prozm As ProcentniVelikost = New ProcentniVelikost()
         Dim img As Image = Nothing
@@ -299,8 +297,8 @@ Partial Public Class Form1
             ' The overlay image is optional. The placement dialog opens even if loading failed and
             ' img is still Nothing.
             If File.Exists(graphics_file_tb.Text) Then img = Bitmap.FromFile(graphics_file_tb.Text)
-            frmSvisly = New Plov_Ram(ppoz, prozm, TypyRamecku.MalaGrafika, img, "")
-            With frmSvisly
+            frmGrafika = New Plov_Ram(ppoz, prozm, TypyRamecku.MalaGrafika, img, "")
+            With frmGrafika
                 .Vzorek = vzorek
                 ' The saved placement changes only when the dialog returns OK.
                 If .ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Try
@@ -417,8 +415,8 @@ Partial Public Class Form1
             ' menu can show it again.
             Visible = Not WorkingOnBackground
             SplitContainer1.Enabled = Not WorkingOnBackground
-            NotifyIcon1.Text = CStr(Msg.Item(93))
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(), ToolTipIcon.Info)
+            NotifyIcon1.Text = Msg.Item(93)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(), ToolTipIcon.Info)
             ' The handler is removed before it is added, so repeated toggling never attaches
             ' Novysoubor more than once.
             RemoveHandler FileSystemWatcher1.Created, AddressOf Novysoubor
@@ -433,10 +431,10 @@ Partial Public Class Form1
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Exclamation)
             If Not IO.Directory.Exists(TextBox1.Text) Then
-                err.SetError(TextBox1, CStr(Msg.Item(88)))
+                err.SetError(TextBox1, Msg.Item(88))
             End If
             If Not IO.Directory.Exists(TextBox2.Text) Then
-                err.SetError(TextBox2, CStr(Msg.Item(88)))
+                err.SetError(TextBox2, Msg.Item(88))
                 ' Creating the missing output folder does not start watching. The button has to be
                 ' pressed again.
                 If TextBox2.Text <> "" AndAlso MsgBox(Msg.Item(92), MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -469,12 +467,12 @@ Partial Public Class Form1
         Dim path As String = e.FullPath
         Dim dbfotodatatemp As dbfoto.fotodataDataTable = Nothing
         Try
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(path), ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(path), ToolTipIcon.Info)
             My.Application.DoEvents()
             dbfotodatatemp = TextLoad(path)
             ' Only the first row that TextLoad returns is processed.
             akce(CType(dbfotodatatemp.Rows(0), dbfoto.fotodataRow))
-            NotifyIcon1.ShowBalloonTip(1, CStr(Msg.Item(93)), TextDoBublinyRobota(), ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(1, Msg.Item(93), TextDoBublinyRobota(), ToolTipIcon.Info)
         Catch ex As Exception
             ' Errors are only shown in the status bar, so one failed file does not stop the
             ' watcher.
@@ -553,11 +551,11 @@ Partial Public Class Form1
         formular.ShowDialog(Me)
     End Sub
 
-    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles display_map_chb.CheckedChanged
+    Private Sub display_map_chb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles display_map_chb.CheckedChanged
         GroupBox3.Enabled = display_map_chb.Checked
     End Sub
 
-    Private Sub CheckBox27_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged, RadioButton17.CheckedChanged, RadioButton18.CheckedChanged
+    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged, RadioButton17.CheckedChanged, RadioButton18.CheckedChanged
         CheckBox27.Enabled = RadioButton18.Checked
         VelikostCtrl1.Enabled = Not (RadioButton18.Checked And CheckBox27.Checked)
     End Sub

@@ -15,16 +15,16 @@ Partial Public Class Form1
         Dim fotodataTable As dbfoto.fotodataDataTable = New dbfoto.fotodataDataTable
         Dim row As dbfoto.fotodataRow = Nothing
         Dim file As FileInfo = Nothing
-        Dim odDo, geostring As String
+        Dim predpona, geostring As String
         geostring = ""
         Dim GPS As EXIFeditor.Metadata_lite.GPS
         GPS = New EXIFeditor.Metadata_lite.GPS
-        odDo = "Geo:"
+        predpona = "Geo:"
         Dim cx As Integer
-        Dim ex As Metadata_lite
+        Dim md As Metadata_lite
         Dim arr As New System.Collections.ArrayList
         file = Nothing
-        ex = Nothing
+        md = Nothing
         cx = 0
         ' With an empty name, every file in the TextBox1 folder whose extension starts with "jp"
         ' and ends with "g" is taken, for example .jpg and .jpeg. Each row starts with empty text
@@ -68,15 +68,15 @@ Partial Public Class Form1
         ' cx restarts at 0 here so that the status line counts photos from 1 to Rows.Count.
         For Each row In fotodataTable.Rows
             arr.Clear()
-            status1.Text = String.Format(CStr(Msg.Item((69))), cx + 1, fotodataTable.Rows.Count)
+            status1.Text = String.Format(Msg.Item(69), cx + 1, fotodataTable.Rows.Count)
             cx += 1
-            ' Metadata is read once per row, and the same ex is passed to InfoRamecek below.
-            ex = New EXIFeditor.Metadata_lite(row.fullpath)
-            ex.ReadAllMetadata()
+            ' Metadata is read once per row, and the same md is passed to InfoRamecek below.
+            md = New EXIFeditor.Metadata_lite(row.fullpath)
+            md.ReadAllMetadata()
 
             ' Photos without GPS keep the 0 and 0 set when their row was created.
-            If EXIFeditor.Metadata_lite.ContainsGPS(ex.Metadata) Then
-                GPS = EXIFeditor.Metadata_lite.GPSinfo(ex.Metadata)
+            If EXIFeditor.Metadata_lite.ContainsGPS(md.Metadata) Then
+                GPS = EXIFeditor.Metadata_lite.GPSinfo(md.Metadata)
                 'souřadnice nechávám jak jsou, znaménkem se vyznačuje S a N a W a E
                 'každou zvlášť
                 row.GPS_lat = CDec(GPS.GPSLatitude)
@@ -98,7 +98,7 @@ Partial Public Class Form1
                 arr.Add(TextBox10.Text)
             End If
             If CheckBox5.Checked = True Then
-                arr.Add(InfoRamecek(ex))
+                arr.Add(InfoRamecek(md))
             End If
 
             '   statické informace o souboru
@@ -154,14 +154,14 @@ Partial Public Class Form1
                     Else
                         'zobrazím získaný řetězec (má dopředu místo a odstavec)
                         If CheckBox32.Checked = True Then
-                            ' The prefix is set on both branches because odDo keeps its value from
+                            ' The prefix is set on both branches because predpona keeps its value from
                             ' one photo to the next. The result is "[Geo:text]" or "[text]".
-                            odDo = "Geo:"
+                            predpona = "Geo:"
                         Else
-                            odDo = ""
+                            predpona = ""
 
                         End If
-                        arr.Add(String.Format("[{0}{1}]", odDo, geostring))
+                        arr.Add(String.Format("[{0}{1}]", predpona, geostring))
                     End If
                 Catch ex2 As Exception
                 End Try
@@ -273,7 +273,7 @@ Partial Public Class Form1
         If Directory.Exists(TextBox1.Text) Then
             err.SetError(TextBox1, "")
         Else
-            err.SetError(TextBox1, CStr(Msg.Item((72))))
+            err.SetError(TextBox1, Msg.Item(72))
             Exit Sub
         End If
         ' The dialog receives the folder through Tag and opens only after the folder was confirmed
@@ -353,7 +353,7 @@ Partial Public Class Form1
     ''' Returns the Tag of the checked button, or 1 when none is checked.
     ''' </summary>
     Private Function GetPomerStranControl() As Integer
-        Dim ret As Integer = 1
+        Dim ret As Integer = PomerStran.Pomer15_10
         For Each rb As Control In Panel1.Controls
             If TypeOf (rb) Is RadioButton Then
                 Dim cr As RadioButton
@@ -421,8 +421,8 @@ Partial Public Class Form1
                                                 "Images-median.dll", _
                                                 "MiriMexComponent.dll"}
         Dim aboutstr As String = ""
-        aboutstr &= Msg.Item((15)) & Application.ProductName.ToString & " - " & atrd.Description.ToString & vbNewLine & vbNewLine
-        aboutstr &= Msg.Item((16)) & Application.ProductVersion.ToString & " (" & datum.ToLongDateString & " " & datum.ToShortTimeString & ")" & vbNewLine
+        aboutstr &= Msg.Item(15) & Application.ProductName.ToString & " - " & atrd.Description.ToString & vbNewLine & vbNewLine
+        aboutstr &= Msg.Item(16) & Application.ProductVersion.ToString & " (" & datum.ToLongDateString & " " & datum.ToShortTimeString & ")" & vbNewLine
         aboutstr &= ".NET Framework: " & Environment.Version.ToString & vbNewLine
         aboutstr &= "Copyright: " & atr.Copyright.ToString & vbNewLine
         aboutstr &= "web: http://www.fotoweb.example" & vbNewLine
@@ -432,9 +432,9 @@ Partial Public Class Form1
             aboutstr &= "   " & a & vbNewLine
         Next
         aboutstr &= vbNewLine
-        aboutstr &= Msg.Item((101)) & vbNewLine & "(es) Miguel Ortega" & vbNewLine
+        aboutstr &= Msg.Item(101) & vbNewLine & "(es) Miguel Ortega" & vbNewLine
         aboutstr &= vbNewLine
-        aboutstr &= Msg.Item((102))
+        aboutstr &= Msg.Item(102)
         aboutbox.Text = aboutstr
     End Sub
 
@@ -443,12 +443,12 @@ Partial Public Class Form1
         Dim verze As System.Version
         verze = objAssembly.GetName.Version
         Dim datum As New Date(2009, 1, 1)
-        Dim aktualni_dir As String = ""
-        aktualni_dir = My.Application.Info.DirectoryPath
-        aktualni_dir &= "\" & My.Application.Info.AssemblyName & ".exe"
+        Dim cesta_exe As String = ""
+        cesta_exe = My.Application.Info.DirectoryPath
+        cesta_exe &= "\" & My.Application.Info.AssemblyName & ".exe"
         ' The fixed date is kept only when GetLastWriteTime throws.
         Try
-            datum = System.IO.File.GetLastWriteTime(aktualni_dir)
+            datum = System.IO.File.GetLastWriteTime(cesta_exe)
         Catch ex As Exception
 
         End Try
@@ -490,7 +490,7 @@ Partial Public Class Form1
     Private Sub DoPreviewUpdate()
         Dim fotodataTable As dbfoto.fotodataDataTable
         Dim fotodataRow As dbfoto.fotodataRow = Nothing
-        Dim obr_route As Bitmap = Nothing
+        Dim obr_nahled As Bitmap = Nothing
 
         Try
             If update_preview.Checked = False Then
@@ -514,9 +514,9 @@ GetFoto:
             If fotodataTable.Rows.Count > 0 Then
                 fotodataRow = fotodataTable.Rows(0)
 
-                obr_route = GetRenderedBitmap(fotodataRow)
-                If obr_route Is Nothing Then Exit Sub
-                picDest.Image = obr_route
+                obr_nahled = GetRenderedBitmap(fotodataRow)
+                If obr_nahled Is Nothing Then Exit Sub
+                picDest.Image = obr_nahled
             End If
         Catch ex As Exception
             status1.Text = ex.Message
@@ -579,7 +579,7 @@ GetFoto:
     Private Sub use_my_photo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles use_my_photo.CheckedChanged
         If use_my_photo.Checked = True Then
             PreviewPhotoSelectedIndex = 0
-            status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
+            status1.Text = String.Format(Msg.Item(81), GetPreviewPhotoFilename)
         Else
             status1.Text = ""
             PreviewPhotoSelectedIndex = -1
@@ -603,7 +603,7 @@ GetFoto:
         Else
             PreviewPhotoSelectedIndex += 1
         End If
-        status1.Text = String.Format(Msg.Item((81)), GetPreviewPhotoFilename)
+        status1.Text = String.Format(Msg.Item(81), GetPreviewPhotoFilename)
         status2.Text = System.IO.Path.GetFileName(GetPreviewPhotoFilename())
         DoPreviewUpdate()
 
